@@ -2584,3 +2584,49 @@ Public Class wasimDataSet
         End Property
     End Class
 End Class
+
+Namespace wasimDataSetTableAdapters
+
+    '''<summary>
+    '''Fills a table of wasimDataSet from the database that My.Settings.wasimConnectionString1 names.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public MustInherit Class wasimTableAdapter
+        Inherits Global.System.ComponentModel.Component
+
+        Public Property ClearBeforeFill() As Boolean = True
+
+        Protected Function FillTable(ByVal dataTable As Global.System.Data.DataTable, ByVal selectCommandText As String) As Integer
+            Dim connection As New Global.System.Data.OleDb.OleDbConnection()
+            connection.ConnectionString = Global.CALTEVO.My.MySettings.Default.wasimConnectionString1
+            If Me.ClearBeforeFill Then
+                dataTable.Clear()
+            End If
+            Return New Global.System.Data.OleDb.OleDbDataAdapter(selectCommandText, connection).Fill(dataTable)
+        End Function
+    End Class
+
+    Partial Public Class CropsTableAdapter
+        Inherits wasimTableAdapter
+
+        Public Overridable Function Fill(ByVal dataTable As wasimDataSet.CropsDataTable) As Integer
+            Return Me.FillTable(dataTable, "SELECT * FROM Crops")
+        End Function
+    End Class
+
+    Partial Public Class SoilsTableAdapter
+        Inherits wasimTableAdapter
+
+        Public Overridable Function Fill(ByVal dataTable As wasimDataSet.SoilsDataTable) As Integer
+            Return Me.FillTable(dataTable, "SELECT * FROM Soils")
+        End Function
+    End Class
+
+    Partial Public Class IrrigationTableAdapter
+        Inherits wasimTableAdapter
+
+        Public Overridable Function Fill(ByVal dataTable As wasimDataSet.IrrigationDataTable) As Integer
+            Return Me.FillTable(dataTable, "SELECT * FROM Irrigation")
+        End Function
+    End Class
+End Namespace
