@@ -76,20 +76,19 @@ Partial Public Class frm_main
 
                 Dim i As Integer
                 For i = 1 To 7
-                    ' Pathogen i reads P_risk at index i + 1, so slots 1 to 7 follow the order
-                    ' Giardia, Cryptosporidium, Salmonella, Shigella, Campylobacter, Rotavirus, E.
-                    ' coli that the checkbox blocks below rely on; slots 0 and 8 to 11 stay
-                    ' unused.
+                    ' Pathogen i reads P_risk at index i + 1, so slots 1 to 7 hold
+                    ' Cryptosporidium, Giardia, Salmonella, Shigella, Campylobacter, Rotavirus and
+                    ' E. coli, the order of DG_risk; slots 0 and 8 to 11 stay unused.
                     P_risk1(i) = P_risk(i + 1, t)
 
 
                 Next
                 If Chk_Giardia.Checked Then
-                    List1.Add(x1, P_risk1(1))
+                    List1.Add(x1, P_risk1(2))
 
                 End If
                 If Chk_crypt.Checked Then
-                    List2.Add(x1, P_risk1(2))
+                    List2.Add(x1, P_risk1(1))
 
                 End If
                 If chk_salm.Checked Then

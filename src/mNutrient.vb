@@ -57,10 +57,10 @@ Public Class mNutrient
                 f2 = 0.05
             End If
         End If
-        ' The stable target is active*(1/f - 1), which is 49 times active for an f of 0.02. A
-        ' positive result moves N from active to stable and a negative one moves it back; both are
-        ' capped so neither pool goes below zero.
-        Ntransfer = beta_transfer * OrgN_active * (1 / f - 1) - OrgN_stable
+        ' The stable target is active*(1/f - 1), which is 49 times active for an f of 0.02, and
+        ' beta_transfer of the gap to it moves each day. A positive result moves N from active to
+        ' stable and a negative one moves it back; both are capped so neither pool goes below zero.
+        Ntransfer = beta_transfer * (OrgN_active * (1 / f - 1) - OrgN_stable)
         If Ntransfer > 0 Then
             If Ntransfer > OrgN_active Then
                 Ntransfer = OrgN_active

@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the message boxes and file dialogs that the program opens while it lives, as a user
 ''' would: a box with only OK gets OK; a Yes/No box and a file dialog take the next answer ("Yes",
-''' "No", a file name or "Cancel"). The texts of the boxes are kept in Shown.
+''' "No", a file name or "Cancel"; Cancel when none is left). Shown keeps the texts of the boxes
+''' and the titles of the file dialogs.
 ''' </summary>
 Friend NotInheritable Class Dialogs
     Implements IDisposable
@@ -27,7 +28,8 @@ Friend NotInheritable Class Dialogs
                     Dim reply As String = If(buttons.Any(Function(b) b.Text = "OK"), "OK", answers.Dequeue())
                     buttons.First(Function(b) b.Text = reply).PerformClick()
                 Case "DialogForm"
-                    Dim reply As String = answers.Dequeue()
+                    Shown.Add(form.Text)
+                    Dim reply As String = If(answers.Count > 0, answers.Dequeue(), "Cancel")
                     If reply <> "Cancel" Then
                         AllControls(form).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = reply
                         reply = If(buttons.Any(Function(b) b.Text = "Open"), "Open", "Save")

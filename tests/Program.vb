@@ -24,8 +24,13 @@ Friend Module Program
         Return Forms.frm_start
     End Function
 
-    Public Function OpenMain() As frm_main
-        Start().Button1.PerformClick()
+    ''' <summary>
+    ''' The main window, on the shipped Wasim.mdb changed first by the SQL given.
+    ''' </summary>
+    Public Function OpenMain(Optional ByVal sql As String = Nothing) As frm_main
+        Dim start = Program.Start()
+        If sql IsNot Nothing Then Query(sql)
+        start.Button1.PerformClick()
         Application.DoEvents()
         Return Forms.frm_main
     End Function
@@ -47,6 +52,59 @@ Friend Module User
     Public Sub Press(ByVal button As Button)
         Find(button).PerformClick()
     End Sub
+
+    Public Sub Press(ByVal button As ToolStripItem)
+        Find(button.Owner)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Writes an .xlsx in a folder of the tests, one array a row, and gives its path.
+    ''' </summary>
+    Public Function Workbook(ByVal name As String, ByVal ParamArray rows()() As Object) As String
+        Dim file As String = Folder(name)
+        Using book As New ClosedXML.Excel.XLWorkbook()
+            Dim sheet = book.AddWorksheet("Sheet1")
+            For row = 0 To rows.Length - 1
+                For column = 0 To rows(row).Length - 1
+                    If rows(row)(column) IsNot Nothing Then sheet.Cell(row + 1, column + 1).Value = ClosedXML.Excel.XLCellValue.FromObject(rows(row)(column))
+                Next
+            Next
+            book.SaveAs(file)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' The cells of the first sheet of an .xlsx, row by row up to the last used row and column:
+    ''' Nothing when empty, a Double for a number.
+    ''' </summary>
+    Public Function Sheet(ByVal file As String) As Object()()
+        Using book As New ClosedXML.Excel.XLWorkbook(file)
+            Dim used = book.Worksheet(1).RangeUsed(ClosedXML.Excel.XLCellsUsedOptions.Contents)
+            Return Enumerable.Range(1, used.LastRow().RowNumber()).Select(Function(row) Enumerable.Range(1, used.LastColumn().ColumnNumber()).Select(Function(column)
+                Dim value = book.Worksheet(1).Cell(row, column).Value
+                Return If(value.IsBlank, Nothing, If(value.IsNumber, CObj(value.GetNumber()), value.ToString()))
+            End Function).ToArray()).ToArray()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A path in a folder of the tests, with no file there yet.
+    ''' </summary>
+    Public Function Folder(ByVal name As String) As String
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "caltevo-tests", name)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.Delete(file)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' The cells of a grid, row by row.
+    ''' </summary>
+    Public Function Cells(ByVal grid As DataGridView) As Object()()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(row) row.Cells.Cast(Of DataGridViewCell).Select(Function(cell) cell.Value).ToArray()).ToArray()
+    End Function
 
     ''' <summary>
     ''' Moves a slider as a user does, so that its Scroll handler runs.

@@ -1,0 +1,80 @@
+Public Class ClimateTests
+    Private Shared Function ClimateFile() As String
+        Return Workbook("climate.xlsx",
+            {"Day", "Month", "Year", "Tmin", "Tmax", "Rain", "ET0", "RH", "Wind", "Sun"},
+            {15, 6, 2025, 15, 29, 0, 4.5, 60, 2, 10},
+            {16, 6, 2025, 14.5, 27.25, 3.2, 3.9, 70, 3.5, 8},
+            {17, 6, 2025, 16, 30.5, 0, 5.1, 55, 1.5, 12},
+            {18, Nothing, 2025, 16, 30, 0, 5, 55, 1.5, 12},
+            {19, 6, 2025, 16, 30, 0, 5, 55, 1.5, 12})
+    End Function
+
+    Private Shared Sub Import(ByVal main As frm_main, ByVal method As String, ByVal file As String)
+        main.CB_ETmethod.Text = method
+        Using boxes As New Dialogs(file)
+            Press(main.TS_import)
+            Assert.Equal("Climate file was successfully uploaded", boxes.Shown.Last())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportFillsTheGridByEachEtMethodUpToTheFirstEmptyRow()
+        Dim main = OpenMain()
+        Dim file = ClimateFile()
+        main.Lat_txt.Text = "40"
+        main.Land_txt.Text = "200"
+
+        Import(main, "Hargreaves-Samani", file)
+        Assert.Equal({"15/06/2025", "16/06/2025", "17/06/2025"}, Cells(main.DGClima).Select(Function(row) row(0)))
+        Assert.Equal({"14.50", "27.25", Nothing, Nothing, Nothing, "3.20", "6.38"}, Cells(main.DGClima)(1).Skip(1))
+        Assert.Equal({"6.88", "6.38", "7.22"}, Cells(main.DGClima).Select(Function(row) row(7)))
+
+        Slide(main.HSB_RH, 8)
+        Slide(main.HSB_WS, 9)
+        Slide(main.HSB_SH, 10)
+        Import(main, "Penman-Monteith", file)
+        Assert.Equal({"14.50", "27.25", "70.00", "3.50", "8.00", "3.20", "4.72"}, Cells(main.DGClima)(1).Skip(1))
+        Assert.Equal({"5.27", "4.72", "5.72"}, Cells(main.DGClima).Select(Function(row) row(7)))
+
+        Import(main, "Assigned", file)
+        Assert.Equal({"4.50", "3.90", "5.10"}, Cells(main.DGClima).Select(Function(row) row(7)))
+    End Sub
+
+    <Fact>
+    Public Sub SavedGridHasItsHeaderAndOpensAgain()
+        Dim main = OpenMain()
+        Import(main, "Assigned", ClimateFile())
+        Dim saved = Folder("climate-saved.xlsx")
+        Using New Dialogs(saved)
+            Press(main.TS_save)
+        End Using
+        Dim rows = Sheet(saved)
+        Assert.Equal({"Day", "Month", "Year", "Tmin", "Tmax", "RH (%)", "Wind (m/s)", "Sun (h)", "Rain", "ET"}, rows(0))
+        Assert.Equal({16.0, 6.0, 2025.0, 14.5, 27.25, Nothing, Nothing, Nothing, 3.2, 3.9}, rows(2))
+        Assert.Equal(4, rows.Length)
+
+        Dim before = Cells(main.DGClima)
+        Slide(main.HSB_rain, 9)
+        Slide(main.HSB_ET0, 10)
+        Import(main, "Assigned", saved)
+        Assert.Equal(before, Cells(main.DGClima))
+    End Sub
+
+    <Fact>
+    Public Sub UnreadableColumnSliderOrCancelOpensAndWritesNothing()
+        Dim main = OpenMain()
+        main.CB_ETmethod.Text = "Penman-Monteith"
+        Using boxes As New Dialogs()
+            Press(main.TS_import)
+            Assert.Equal({"Missing records or error in reading Penman-Monteith climate parameters"}, boxes.Shown)
+        End Using
+        Assert.Equal(0, main.DGClima.Rows.Count)
+
+        Dim saved = Folder("climate-cancelled.xlsx")
+        Using boxes As New Dialogs("Cancel")
+            Press(main.TS_save)
+            Assert.Single(boxes.Shown)
+        End Using
+        Assert.False(IO.File.Exists(saved))
+    End Sub
+End Class
