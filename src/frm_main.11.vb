@@ -138,12 +138,14 @@ Partial Public Class frm_main
     Private Sub ToolStripButton5_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripButton5.Click
         ' With no rows there is nothing to remove.
         Dim rown = DG_irr.Rows.Count
+        ' The selection is read first: removing a row clears it under Mono.
+        Dim selected = DG_irr.SelectedRows.Cast(Of DataGridViewRow).ToList()
         If rown <> 0 Then
 ' Scan from the first row for a selected row and remove it. Removing shifts every later row up by
 ' one, so the scan restarts from the top after each removal rather than going on with stale
 ' indexes.
 Back:       For myindex = 1 To CInt(rown)
-                If DG_irr.Rows(myindex - 1).Selected = True Then
+                If selected.Contains(DG_irr.Rows(myindex - 1)) Then
                     DG_irr.Rows.RemoveAt(myindex - 1)
                     ' rown counts the rows left, so each restarted scan stops at the new last row.
                     rown = rown - 1

@@ -125,7 +125,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
         ''' <summary>
         ''' The value of the first cell: Nothing when empty, a Double for a number. A text that
-        ''' reads as a number in the current culture is stored as that number, as Excel does.
+        ''' reads as a finite number in the current culture is stored as that number, as Excel does.
         ''' </summary>
         Public Property Value() As Object
             Get
@@ -147,7 +147,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 Dim number As Double
                 If value Is Nothing OrElse TypeOf value Is DBNull Then
                     cells.FirstCell().Value = Blank.Value
-                ElseIf TypeOf value Is String AndAlso Not Double.TryParse(CStr(value), NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, number) Then
+                ElseIf TypeOf value Is String AndAlso Not (Double.TryParse(CStr(value), NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, number) AndAlso Not Double.IsNaN(number) AndAlso Not Double.IsInfinity(number)) Then
                     cells.FirstCell().Value = CStr(value)
                 ElseIf TypeOf value Is Date Then
                     cells.FirstCell().Value = CDate(value)

@@ -1,5 +1,5 @@
 Public Class ClimateTests
-    Private Shared Function ClimateFile() As String
+    Friend Shared Function ClimateFile() As String
         Return Workbook("climate.xlsx",
             {"Day", "Month", "Year", "Tmin", "Tmax", "Rain", "ET0", "RH", "Wind", "Sun"},
             {15, 6, 2025, 15, 29, 0, 4.5, 60, 2, 10},
@@ -9,7 +9,7 @@ Public Class ClimateTests
             {19, 6, 2025, 16, 30, 0, 5, 55, 1.5, 12})
     End Function
 
-    Private Shared Sub Import(ByVal main As frm_main, ByVal method As String, ByVal file As String)
+    Friend Shared Sub Import(ByVal main As frm_main, ByVal method As String, ByVal file As String)
         main.CB_ETmethod.Text = method
         Using boxes As New Dialogs(file)
             Press(main.TS_import)
@@ -76,5 +76,49 @@ Public Class ClimateTests
             Assert.Single(boxes.Shown)
         End Using
         Assert.False(IO.File.Exists(saved))
+    End Sub
+
+    <Fact>
+    Public Sub AddRecordDatesTheDayAfterTheLastAndRemoveTakesTheLast()
+        Dim main = OpenMain()
+        main.CB_ETmethod.Text = "Hargreaves-Samani"
+        Press(main.ToolStripButton1)
+        Press(main.ToolStripButton1)
+        Press(main.ToolStripButton1)
+        Assert.Equal({1, 2, 3}.Select(Function(d) Date.Today.AddDays(d).ToString("dd/MM/yyyy")), Cells(main.DGClima).Select(Function(row) CStr(row(0))))
+        Press(main.ToolStripButton2)
+        Assert.Equal(Date.Today.AddDays(2).ToString("dd/MM/yyyy"), Cells(main.DGClima).Last()(0))
+        Assert.Equal(2, main.DGClima.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub CalculateEtFillsTheEt0ColumnByTheChosenMethodOrSaysWhatIsMissing()
+        Dim main = OpenMain()
+        main.CB_ETmethod.Text = "Hargreaves-Samani"
+        Using boxes As New Dialogs()
+            Press(main.ToolStripButton3)
+            Assert.Equal({"Climate records are missing! load climate file before estimating ET0"}, boxes.Shown)
+        End Using
+
+        main.Land_txt.Text = "200"
+        Slide(main.HSB_RH, 8)
+        Slide(main.HSB_WS, 9)
+        Slide(main.HSB_SH, 10)
+        For Each method In {New With {.Name = "Hargreaves-Samani", .ET0 = {"6.88", "6.38", "7.22"}}, New With {.Name = "Penman-Monteith", .ET0 = {"5.27", "4.72", "5.72"}}}
+            main.Lat_txt.Text = "0"
+            Import(main, method.Name, ClimateFile())
+            main.Lat_txt.Text = "40"
+            Using boxes As New Dialogs()
+                Press(main.ToolStripButton3)
+                Assert.Equal({"Done"}, boxes.Shown)
+            End Using
+            Assert.Equal(method.ET0, Cells(main.DGClima).Select(Function(row) row(7)))
+        Next
+
+        main.Lat_txt.Text = "north"
+        Using boxes As New Dialogs()
+            Press(main.ToolStripButton3)
+            Assert.Equal({"Insert Latitude in the appropriate format i.e. 53.128"}, boxes.Shown)
+        End Using
     End Sub
 End Class

@@ -53,6 +53,19 @@ Friend Module User
         Find(button).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Types keys into a box as a user does: its KeyPress handlers run first, and a key they do not
+    ''' block reaches the text (a backspace takes the last character off).
+    ''' </summary>
+    Public Function Typed(ByVal box As Control, ByVal keys As String) As String
+        For Each key In keys
+            Dim press As New KeyPressEventArgs(key)
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {press})
+            If Not press.Handled Then box.Text = If(key = ControlChars.Back, box.Text.Remove(box.Text.Length - 1), box.Text & key)
+        Next
+        Return box.Text
+    End Function
+
     Public Sub Press(ByVal button As ToolStripItem)
         Find(button.Owner)
         button.PerformClick()
