@@ -1,0 +1,103 @@
+''' <summary>
+''' The rules the run and the risk assessment rest on, each branch once, against values worked out
+''' by hand from the formulas.
+''' </summary>
+Public Class RulesTests
+    <Theory>
+    <InlineData("0", 40, 9, 100, 0)>
+    <InlineData("11007025", 40, 6, 100, 0)>
+    <InlineData("11007025", 40, 7, 100, 25)>
+    <InlineData("22030010", 25, 0, 100, 0)>
+    <InlineData("22030010", 35, 0, 100, 25)>
+    <InlineData("33050040", 60, 0, 100, 20)>
+    <InlineData("32010050", 20, 0, 100, 0)>
+    <InlineData("40000000", 90, 30, 100, 0)>
+    Public Sub AutomaticIrrigationTriggersAndAmounts(ByVal code As String, ByVal deficit As Single, ByVal daysSinceLast As Integer, ByVal capacity As Single, ByVal amount As Single)
+        Assert.Equal(amount, mInterface.auto_irr_volume(code, deficit, daysSinceLast, capacity))
+    End Sub
+
+    <Fact>
+    Public Sub IrrigationCodesPadTheirValuesToThreeDigits()
+        Dim main = Forms.frm_main
+        main.CBtiming1.Text = "Fixed deficit (mm)"
+        main.CBamount1.Text = "Fixed amount (mm)"
+        main.HSBtiming1.Value = 35
+        main.HSBamount1.Value = 7
+        Assert.Equal("21035007", mInterface.Irr_code(main.HSBtiming1, main.HSBamount1, main.CBtiming1, main.CBamount1))
+        main.CBtiming1.Text = "Fixed interval"
+        main.CBamount1.Text = "Return to fixed deficit (mm)"
+        main.HSBtiming1.Value = 120
+        main.HSBamount1.Value = 100
+        Assert.Equal("12120100", mInterface.Irr_code(main.HSBtiming1, main.HSBamount1, main.CBtiming1, main.CBamount1))
+        main.CBtiming1.Text = "No irrigation"
+        Assert.Equal("40000000", mInterface.Irr_code(main.HSBtiming1, main.HSBamount1, main.CBtiming1, main.CBamount1))
+    End Sub
+
+    <Fact>
+    Public Sub RootsGrowInAnSCurveAndCoverFollowsTheStages()
+        Assert.Equal({0, 0.05, 0.6509, 1.2}, {-1, 0, 3, 7}.Select(Function(day) Math.Round(mWaterbalance.find_rdepth(day, 0.05, 6, 1.2), 4)))
+        Assert.Equal({0, 0, 0.1, 0.2, 0.55, 0.9, 0.9, 0.45, 0}, {1, 2, 3, 4, 5, 7, 8, 9, 11}.Select(Function(day) Math.Round(mWaterbalance.ccover(day, 2, 4, 6, 8, 10, 90), 4)))
+        Assert.Equal(0.15F, mWaterbalance.ccover(5, 2, 4, 6, 8, 10, 15))
+    End Sub
+
+    <Fact>
+    Public Sub LayersRunoffAndTheDailyBalance()
+        Dim theta(4) As Single
+        mWaterbalance.assign_thetas(theta, 0.3, 0.15, 0.45, 0.5, 1.0, 0.5)
+        Assert.Equal({15, 15, 60, 75, 37.5}, theta.Select(Function(t) Math.Round(t, 3)))
+        mWaterbalance.assign_thetas(theta, 0.3, 0.15, 0.45, 0.05, 1.0, 0.5)
+        Assert.Equal({0.0F, 0.0F}, {theta(2), theta(3)})
+
+        Dim w(2) As Single, retention As Single
+        mWaterbalance.runoff_factors(75, w, retention)
+        Assert.Equal(190.08, retention, 2)
+        Assert.Equal({0, 0, 25.367}, {mWaterbalance.runoff(0, 4, 16, w, retention), mWaterbalance.runoff(5, 4, 16, w, retention), Math.Round(mWaterbalance.runoff(60, 16, 16, w, retention), 3)})
+
+        Dim capacity As Single() = {0, 16, 40, 100, 30}
+        Dim transpiration, evaporation As Single
+        For Each day In {New With {.Water = New Single() {0, 10, 20, 30}, .Rain = 20, .Demand = 4, .Cover = 0.5, .After = {16.0, 30.0, 30.0}, .Transpiration = 2.0, .Evaporation = 2.0, .Drainage = 0.0},
+                         New With {.Water = New Single() {0, 2, 20, 30}, .Rain = 0, .Demand = 6, .Cover = 0.5, .After = {0.0, 17.8667, 30.0}, .Transpiration = 2.1333, .Evaporation = 2.0, .Drainage = 0.0},
+                         New With {.Water = New Single() {0, 15, 39, 99}, .Rain = 10, .Demand = 2, .Cover = 1.0, .After = {16.0, 40.0, 100.0}, .Transpiration = 2.0, .Evaporation = 0.0, .Drainage = 5.0}}
+            Dim drainage As Single = 0
+            mWaterbalance.Water_balance(day.Water, capacity, day.Rain, day.Demand, day.Cover, transpiration, evaporation, drainage, 0)
+            Assert.Equal(day.After, day.Water.Skip(1).Select(Function(t) Math.Round(t, 4)))
+            Assert.Equal({day.Transpiration, day.Evaporation, day.Drainage}, {Math.Round(transpiration, 4), Math.Round(evaporation, 4), Math.Round(drainage, 4)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NutrientPoolsStartAndStayAtTheirBalance()
+        Dim orgN, active, stable, fresh As Single
+        Dim no3 As Single = -99
+        Dim nutrients As New mNutrient()
+        nutrients.N_initialisation(0.3, 1.3, 2, 1000, orgN, no3, active, stable, fresh, 10, 0.02)
+        Assert.Equal({7800, 156, 7644, 13.5, 5.186}, {orgN, active, stable, fresh, no3}.Select(Function(v) Math.Round(v, 3)))
+
+        Dim nh4 As Single = 10
+        Dim nitrified, denitrified, volatilised As Single
+        nutrients.N_balance(2, 3, 300, 150, 0.3, 250, active, stable, no3, fresh, 1000, 0, 5, nh4, nitrified, denitrified, volatilised, 0.02, 0.00005, 0.0003, 0.15, 0.98, 0.15, 0.05)
+        Assert.Equal(7644, stable, 1)
+        Assert.Equal(10.0F, nh4)
+
+        Dim solution As Single = 10
+        Dim mineralActive, mineralStable, humic, residue As Single
+        nutrients.P_initialisation(0.3, solution, 7800, 1000, mineralActive, mineralStable, humic, residue, 0.4, 8, 0.03)
+        Assert.Equal({15, 60, 975, 0.01}, {mineralActive, mineralStable, humic, residue}.Select(Function(v) Math.Round(v, 3)))
+
+        Assert.Equal(10.245, nutrients.soil_temp(0.3, 20, 10, 0.01, 1.4), 3)
+    End Sub
+
+    <Fact>
+    Public Sub Et0AndDieOffFactorsAtTheirBounds()
+        Dim main = Forms.frm_main
+        Assert.Equal(0.0F, main.assignET0(-10, -8, 0, 100, 0, 60, 0, 355))
+        Assert.Equal(0.0F, main.Radiation(172, 80))
+        Assert.Equal({-0.1, 1.16, 2.6}, {-2, 22, 35}.Select(Function(t) Math.Round(main.ft_value(t), 4)))
+        Assert.Equal(3.0F, main.x_value(75, 150, 0))
+        For Each band In {New With {.Temperature = -1.0F, .Slope = 0.0, .Intercept = 0.0}, New With {.Temperature = 12.5F, .Slope = 0.0576, .Intercept = 0.0000023}, New With {.Temperature = 30.0F, .Slope = 0.1289, .Intercept = 0.00001}}
+            Dim slope, intercept As Single
+            main.k_value(band.Temperature, slope, intercept)
+            Assert.Equal({band.Slope, band.Intercept}, {Math.Round(slope, 7), Math.Round(intercept, 7)})
+        Next
+    End Sub
+End Class
