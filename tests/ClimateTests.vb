@@ -11,10 +11,7 @@ Public Class ClimateTests
 
     Friend Shared Sub Import(ByVal main As frm_main, ByVal method As String, ByVal file As String)
         main.CB_ETmethod.Text = method
-        Using boxes As New Dialogs(file)
-            Press(main.TS_import)
-            Assert.Equal("Climate file was successfully uploaded", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Climate file was successfully uploaded", ShownBy(Sub() Press(main.TS_import), file).Last())
     End Sub
 
     <Fact>
@@ -45,9 +42,7 @@ Public Class ClimateTests
         Dim main = OpenMain()
         Import(main, "Assigned", ClimateFile())
         Dim saved = Folder("climate-saved.xlsx")
-        Using New Dialogs(saved)
-            Press(main.TS_save)
-        End Using
+        ShownBy(Sub() Press(main.TS_save), saved)
         Dim rows = Sheet(saved)
         Assert.Equal({"Day", "Month", "Year", "Tmin", "Tmax", "RH (%)", "Wind (m/s)", "Sun (h)", "Rain", "ET"}, rows(0))
         Assert.Equal({16.0, 6.0, 2025.0, 14.5, 27.25, Nothing, Nothing, Nothing, 3.2, 3.9}, rows(2))
@@ -64,17 +59,11 @@ Public Class ClimateTests
     Public Sub UnreadableColumnSliderOrCancelOpensAndWritesNothing()
         Dim main = OpenMain()
         main.CB_ETmethod.Text = "Penman-Monteith"
-        Using boxes As New Dialogs()
-            Press(main.TS_import)
-            Assert.Equal({"Missing records or error in reading Penman-Monteith climate parameters"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Missing records or error in reading Penman-Monteith climate parameters"}, ShownBy(Sub() Press(main.TS_import)))
         Assert.Equal(0, main.DGClima.Rows.Count)
 
         Dim saved = Folder("climate-cancelled.xlsx")
-        Using boxes As New Dialogs("Cancel")
-            Press(main.TS_save)
-            Assert.Single(boxes.Shown)
-        End Using
+        Assert.Single(ShownBy(Sub() Press(main.TS_save), "Cancel"))
         Assert.False(IO.File.Exists(saved))
     End Sub
 
@@ -95,10 +84,7 @@ Public Class ClimateTests
     Public Sub CalculateEtFillsTheEt0ColumnByTheChosenMethodOrSaysWhatIsMissing()
         Dim main = OpenMain()
         main.CB_ETmethod.Text = "Hargreaves-Samani"
-        Using boxes As New Dialogs()
-            Press(main.ToolStripButton3)
-            Assert.Equal({"Climate records are missing! load climate file before estimating ET0"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Climate records are missing! load climate file before estimating ET0"}, ShownBy(Sub() Press(main.ToolStripButton3)))
 
         main.Land_txt.Text = "200"
         Slide(main.HSB_RH, 8)
@@ -108,17 +94,11 @@ Public Class ClimateTests
             main.Lat_txt.Text = "0"
             Import(main, method.Name, ClimateFile())
             main.Lat_txt.Text = "40"
-            Using boxes As New Dialogs()
-                Press(main.ToolStripButton3)
-                Assert.Equal({"Done"}, boxes.Shown)
-            End Using
+            Assert.Equal({"Done"}, ShownBy(Sub() Press(main.ToolStripButton3)))
             Assert.Equal(method.ET0, Cells(main.DGClima).Select(Function(row) row(7)))
         Next
 
         main.Lat_txt.Text = "north"
-        Using boxes As New Dialogs()
-            Press(main.ToolStripButton3)
-            Assert.Equal({"Insert Latitude in the appropriate format i.e. 53.128"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Insert Latitude in the appropriate format i.e. 53.128"}, ShownBy(Sub() Press(main.ToolStripButton3)))
     End Sub
 End Class

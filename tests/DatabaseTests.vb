@@ -8,10 +8,7 @@ Public Class DatabaseTests
 
         Slide(main.HSBmaxcover, 70)
         Slide(main.HSBharvest, 250)
-        Using boxes As New Dialogs("Yes")
-            Press(main.Edit_btn)
-            Assert.Equal({"Are you sure you want to change Tomato ?", "Record has been smodified"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Are you sure you want to change Tomato ?", "Record has been smodified"}, ShownBy(Sub() Press(main.Edit_btn), "Yes"))
         Assert.Equal({70, 160}, Query("select MaxCoverXXX, HarvestDate from Crops where Name = 'Tomato'")(0).ItemArray.Select(Function(v) CInt(v)))
         main.CBCrop.Text = "Maize"
         main.CBCrop.Text = "Tomato"
@@ -20,17 +17,11 @@ Public Class DatabaseTests
         Press(main.New_btn)
         Assert.Equal("Crop type", Forms.FrmAddsoil.Label5.Text)
         Forms.FrmAddsoil.txtsoilname.Text = "Late tomato"
-        Using boxes As New Dialogs()
-            Press(Forms.FrmAddsoil.Addrecordbtn)
-            Assert.Equal({"New Record added to the crop Database"}, boxes.Shown)
-        End Using
+        Assert.Equal({"New Record added to the crop Database"}, ShownBy(Sub() Press(Forms.FrmAddsoil.Addrecordbtn)))
         Assert.Equal("Late tomato", main.CBCrop.Text)
         Assert.Equal({91, 160, 8, 70, 115}, Query("select PlantingDate, HarvestDate, EmergenceDateXXX, MaxCoverXXX, CropCoefficientXXX from Crops where Name = 'Late tomato'")(0).ItemArray.Select(Function(v) CInt(v)))
 
-        Using boxes As New Dialogs("Yes")
-            Press(main.Delete_btn)
-            Assert.Equal("Crop record has been removed from the Database", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Crop record has been removed from the Database", ShownBy(Sub() Press(main.Delete_btn), "Yes").Last())
         Assert.Equal(0, Query("select * from Crops where Name = 'Late tomato'").Count)
         Assert.DoesNotContain("Late tomato", main.CBCrop.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Name"))))
     End Sub
@@ -44,26 +35,17 @@ Public Class DatabaseTests
 
         Slide(main.HSBCN, 80)
         Slide(main.HsbFC, 305)
-        Using boxes As New Dialogs("Yes")
-            Press(main.Btnedit)
-            Assert.Equal("Record has been edited", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Record has been edited", ShownBy(Sub() Press(main.Btnedit), "Yes").Last())
         Assert.Equal({0.305, 80}, Query("select FieldCapacity, CurveNumberXXX from Soils where Name = 'Loam'")(0).ItemArray.Select(Function(v) CDbl(v)))
 
         Press(main.Btnaddnew)
         Assert.Equal("Soil type", Forms.FrmAddsoil.Label5.Text)
         Forms.FrmAddsoil.txtsoilname.Text = "Silt loam"
-        Using boxes As New Dialogs()
-            Press(Forms.FrmAddsoil.Addrecordbtn)
-            Assert.Equal({"New Record added to the soil Database"}, boxes.Shown)
-        End Using
+        Assert.Equal({"New Record added to the soil Database"}, ShownBy(Sub() Press(Forms.FrmAddsoil.Addrecordbtn)))
         Assert.Equal("Silt loam", main.CBSoil.Text)
         Assert.Equal({0.46, 0.305, 0.15, 0.4, 25, 80, 1.4}, Query("select Saturation, FieldCapacity, PWP, TauXXX, KvalueXXX, CurveNumberXXX, lambda from Soils where Name = 'Silt loam'")(0).ItemArray.Select(Function(v) CDbl(v)))
 
-        Using boxes As New Dialogs("Yes")
-            Press(main.BtnDelete)
-            Assert.Equal("Record has been removed from the Database", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Record has been removed from the Database", ShownBy(Sub() Press(main.BtnDelete), "Yes").Last())
         Assert.Equal(0, Query("select * from Soils where Name = 'Silt loam'").Count)
         Assert.Equal(3, main.CBSoil.Items.Count)
     End Sub
@@ -83,26 +65,17 @@ Public Class DatabaseTests
         main.CBamount4.Text = "Return to fixed depletion (%)"
         Slide(main.HSBtiming4, 60)
         Slide(main.HSBamount4, 5)
-        Using boxes As New Dialogs("Yes")
-            Press(main.Button11)
-            Assert.Equal("Irrigation record was successfully modified", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Irrigation record was successfully modified", ShownBy(Sub() Press(main.Button11), "Yes").Last())
         Assert.Equal("33060005", Query("select stage_4 from Irrigation where Name = 'Weekly 25 mm'")(0)(0))
 
         Press(main.Button12)
         Assert.Equal("Irrigation regime", Forms.FrmAddsoil.Label5.Text)
         Forms.FrmAddsoil.txtsoilname.Text = "Weekly, then depletion"
-        Using boxes As New Dialogs()
-            Press(Forms.FrmAddsoil.Addrecordbtn)
-            Assert.Equal({"New Record added to the irrigation Database"}, boxes.Shown)
-        End Using
+        Assert.Equal({"New Record added to the irrigation Database"}, ShownBy(Sub() Press(Forms.FrmAddsoil.Addrecordbtn)))
         Assert.Equal("Weekly, then depletion", main.CBirrigation.Text)
         Assert.Equal({"11007025", "11007025", "11007025", "33060005"}, Query("select Stage1, stage2, stage_3, stage_4 from Irrigation where Name = 'Weekly, then depletion'")(0).ItemArray)
 
-        Using boxes As New Dialogs("Yes")
-            Press(main.Button10)
-            Assert.Equal("Record has been removed from the Database", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Record has been removed from the Database", ShownBy(Sub() Press(main.Button10), "Yes").Last())
         Assert.Equal(0, Query("select * from Irrigation where Name = 'Weekly, then depletion'").Count)
         Assert.Equal(4, main.CBirrigation.Items.Count)
     End Sub
@@ -115,10 +88,7 @@ Public Class DatabaseTests
                          New With {.Button = main.Button12, .Name = "Rainfed", .Message = "Irrigation regime already exist"}}
             Press(add.Button)
             Forms.FrmAddsoil.txtsoilname.Text = add.Name
-            Using boxes As New Dialogs()
-                Press(Forms.FrmAddsoil.Addrecordbtn)
-                Assert.Equal({add.Message}, boxes.Shown)
-            End Using
+            Assert.Equal({add.Message}, ShownBy(Sub() Press(Forms.FrmAddsoil.Addrecordbtn)))
             Assert.True(Forms.FrmAddsoil.Visible)
             Forms.FrmAddsoil.Button2.PerformClick()
         Next
@@ -129,12 +99,9 @@ Public Class DatabaseTests
         Slide(main.HSBmaxcover, 50)
         Slide(main.HSBCN, 60)
         Slide(main.HSBtiming1, 9)
-        Using boxes As New Dialogs("No", "No", "No", "No", "No", "No")
-            For Each button In {main.Edit_btn, main.Delete_btn, main.Btnedit, main.BtnDelete, main.Button11, main.Button10}
-                Press(button)
-            Next
-            Assert.Equal(6, boxes.Shown.Count)
-        End Using
+        For Each button In {main.Edit_btn, main.Delete_btn, main.Btnedit, main.BtnDelete, main.Button11, main.Button10}
+            Assert.Single(ShownBy(Sub() Press(button), "No"))
+        Next
         Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Shipped", "Wasim.mdb")), IO.File.ReadAllBytes(Database))
         Assert.Equal({4, 3, 4}, {main.CBCrop.Items.Count, main.CBSoil.Items.Count, main.CBirrigation.Items.Count})
     End Sub

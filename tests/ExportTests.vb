@@ -11,9 +11,7 @@ Public Class ExportTests
 
     Private Shared Function Export(ByVal main As frm_main, ByVal name As String) As Object()()
         Dim file = Folder(name)
-        Using New Dialogs(file)
-            Press(main.btn_export)
-        End Using
+        ShownBy(Sub() Press(main.btn_export), file)
         Return Sheet(file)
     End Function
 
@@ -47,9 +45,7 @@ Public Class ExportTests
         Assert.Equal(AsCell(main.DG_P(7, 9).Value), rows(14)(31))
 
         Dim cancelled = Folder("results-cancelled.xlsx")
-        Using New Dialogs("Cancel")
-            Press(main.btn_export)
-        End Using
+        ShownBy(Sub() Press(main.btn_export), "Cancel")
         Assert.False(IO.File.Exists(cancelled))
     End Sub
 End Class

@@ -54,6 +54,17 @@ Friend Module User
     End Sub
 
     ''' <summary>
+    ''' Does what a user does, answering the boxes and file dialogs it opens as Dialogs does, and
+    ''' gives what they showed.
+    ''' </summary>
+    Public Function ShownBy(ByVal action As Action, ByVal ParamArray answers() As String) As List(Of String)
+        Using boxes As New Dialogs(answers)
+            action()
+            Return boxes.Shown
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Types keys into a box as a user does: its KeyPress handlers run first, and a key they do not
     ''' block reaches the text (a backspace takes the last character off).
     ''' </summary>

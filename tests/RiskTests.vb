@@ -16,10 +16,7 @@ Public Class RiskTests
         main.DG_summaryPath(1, 5).Value = 0.5
         Press(main.Button3)
         main.txtVC.Text = "100"
-        Using boxes As New Dialogs()
-            Press(main.Button2)
-            Assert.Empty(boxes.Shown)
-        End Using
+        Assert.Empty(ShownBy(Sub() Press(main.Button2)))
 
         Assert.Equal(Cells(main.DGplant).Select(Function(row) row(0)), Cells(main.DG_risk).Select(Function(row) row(0)))
         ' Soil concentration: CFU over density 1.4 x root depth 1.2 x 1000; Campylobacter takes 0.66
@@ -59,10 +56,7 @@ Public Class RiskTests
         Assert.Equal({8, 3}, {main.DGPathogen_BP.Rows.Count, main.DGpathogen_Exp.Rows.Count})
 
         main.txtVC.Text = ""
-        Using boxes As New Dialogs()
-            Press(main.Button2)
-            Assert.Equal({"Quantity of soil injested is missing"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Quantity of soil injested is missing"}, ShownBy(Sub() Press(main.Button2)))
         Assert.Equal(0, main.DG_risk.Rows.Count)
     End Sub
 End Class

@@ -28,24 +28,17 @@ Public Class ScheduleTests
         Dim header = {"DAP", "Volume (mm)", "E.coli (CFU/100ml)", "ECw (dS/m)", "Ammonia-N (g/m3)", "Nitrate (g/m3)", "Org-N (g/m3)", "Ortho-P (g/m3)", "Org-P (g/m3)"}
         Dim file = Workbook("schedule.xlsx", header, {10, 25.4, 1000, 1.2, 5, 10, 2, 3, 1}, {20, 30, 0, 0.8, 0, 0, 0, 0, 0})
         Press(main.ToolStripButton4)
-        Using boxes As New Dialogs(file)
-            Press(main.ToolStripButton7)
-            Assert.Equal("Done", boxes.Shown.Last())
-        End Using
+        Assert.Equal("Done", ShownBy(Sub() Press(main.ToolStripButton7), file).Last())
         Assert.Equal({Nothing, "10", "25", "1,000", "1", "5", "10", "2", "3", "1"}, Cells(main.DG_irr)(0))
         Assert.Equal(2, main.DG_irr.Rows.Count)
 
         Dim saved = Folder("schedule-saved.xlsx")
-        Using New Dialogs(saved)
-            Press(main.ToolStripButton6)
-        End Using
+        ShownBy(Sub() Press(main.ToolStripButton6), saved)
         Dim rows = Sheet(saved)
         Assert.Equal(header, rows(0))
         Assert.Equal({10.0, 25.0, 1000.0, 1.0, 5.0, 10.0, 2.0, 3.0, 1.0}, rows(1).Cast(Of Double))
         Dim before = Cells(main.DG_irr)
-        Using New Dialogs(saved)
-            Press(main.ToolStripButton7)
-        End Using
+        ShownBy(Sub() Press(main.ToolStripButton7), saved)
         Assert.Equal(before, Cells(main.DG_irr))
     End Sub
 End Class

@@ -11,9 +11,7 @@ Friend Module Season
             rows.Add({day.Day, day.Month, day.Year, 10 + d Mod 3, 24, If(day.Day = 4, 30, 0), 5})
         Next
         main.CB_ETmethod.Text = "Assigned"
-        Using New Dialogs(Workbook("season.xlsx", rows.ToArray()))
-            Press(main.TS_import)
-        End Using
+        ShownBy(Sub() Press(main.TS_import), Workbook("season.xlsx", rows.ToArray()))
         main.CBCrop.Text = "Maize"
         main.CBSoil.Text = "Loam"
         Dim plant = main.HSBplantdate.Value
@@ -42,10 +40,7 @@ Friend Module Season
     ''' Presses the run button and gives the texts of the boxes it showed.
     ''' </summary>
     Public Function Run(ByVal main As frm_main) As List(Of String)
-        Using boxes As New Dialogs()
-            Press(main.Btn_run)
-            Return boxes.Shown
-        End Using
+        Return ShownBy(Sub() Press(main.Btn_run))
     End Function
 
     ''' <summary>

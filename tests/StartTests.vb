@@ -13,10 +13,7 @@ Public Class StartTests
     Public Sub OkWithTheTermsClearedAsksForThemAndCancelCloses()
         Dim start = Program.Start()
         start.Chk_terms.Checked = False
-        Using boxes As New Dialogs()
-            start.Button1.PerformClick()
-            Assert.Equal({"Please accept the terms and conditions"}, boxes.Shown)
-        End Using
+        Assert.Equal({"Please accept the terms and conditions"}, ShownBy(Sub() start.Button1.PerformClick()))
         Assert.False(Forms.frm_main.Visible)
         start.Button2.PerformClick()
         Assert.True(start.IsDisposed)
