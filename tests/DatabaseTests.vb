@@ -4,7 +4,7 @@ Public Class DatabaseTests
         Dim main = OpenMain()
         main.CBCrop.Text = "Tomato"
         Assert.Equal({91, 98, 125, 160, 210, 230, 150}, {main.HSBplantdate, main.HSBemergencedate, main.HSB20Cover, main.HSBfullcover, main.HSBmaturity, main.HSBharvest, main.HSBrootdate}.Select(Function(b) b.Value))
-        Assert.Equal({"01/Apr", "8", "35", "140", "0.02", "1", "85", "1.15", "0.4"}, {main.lblplantdate, main.lblemergencedate_DAP, main.lbl20cover_DAP, main.LBLharvest_DAP, main.lblplantdepth, main.lblmaxroot, main.lblmaxcover, main.lblkc, main.LblPFraction}.Select(Function(l) l.Text))
+        Assert.Equal({New Date(Date.Today.Year, 1, 1).AddDays(90).ToString("dd/MMM"), "8", "35", "140", "0.02", "1", "85", "1.15", "0.4"}, {main.lblplantdate, main.lblemergencedate_DAP, main.lbl20cover_DAP, main.LBLharvest_DAP, main.lblplantdepth, main.lblmaxroot, main.lblmaxcover, main.lblkc, main.LblPFraction}.Select(Function(l) l.Text))
 
         Slide(main.HSBmaxcover, 70)
         Slide(main.HSBharvest, 250)

@@ -19,7 +19,7 @@ Public Class ScheduleTests
         Press(main.ToolStripButton5)
         Assert.Equal({"20"}, Cells(main.DG_irr).Select(Function(row) row(1)))
         Press(main.ToolStripButton8)
-        Assert.Equal("21/May", main.DG_irr(0, 0).Value)
+        Assert.Equal(CDate(main.lblplantdate.Text).AddDays(20).ToString("dd/MMM"), main.DG_irr(0, 0).Value)
     End Sub
 
     <Fact>

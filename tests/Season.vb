@@ -14,7 +14,8 @@ Friend Module Season
         ShownBy(Sub() Press(main.TS_import), Workbook("season.xlsx", rows.ToArray()))
         main.CBCrop.Text = "Maize"
         main.CBSoil.Text = "Loam"
-        Dim plant = main.HSBplantdate.Value
+        Dim plant = New Date(Date.Today.Year, 5, 1).DayOfYear
+        Slide(main.HSBplantdate, plant)
         For Each stage In {New With {.Bar = main.HSBemergencedate, .Day = 2}, New With {.Bar = main.HSB20Cover, .Day = 4}, New With {.Bar = main.HSBfullcover, .Day = 6},
                            New With {.Bar = main.HSBmaturity, .Day = 8}, New With {.Bar = main.HSBharvest, .Day = 10}, New With {.Bar = main.HSBrootdate, .Day = 6}}
             Slide(stage.Bar, plant + stage.Day - 1)
