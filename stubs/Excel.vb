@@ -144,15 +144,18 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 End Select
             End Get
             Set(ByVal value As Object)
+                Dim cell As IXLCell = cells.FirstCell()
                 Dim number As Double
                 If value Is Nothing OrElse TypeOf value Is DBNull Then
-                    cells.FirstCell().Value = Blank.Value
-                ElseIf TypeOf value Is String AndAlso Not (Double.TryParse(CStr(value), NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, number) AndAlso Not Double.IsNaN(number) AndAlso Not Double.IsInfinity(number)) Then
-                    cells.FirstCell().Value = CStr(value)
+                    cell.Value = Blank.Value
                 ElseIf TypeOf value Is Date Then
-                    cells.FirstCell().Value = CDate(value)
+                    cell.Value = CDate(value)
+                ElseIf Not TypeOf value Is String Then
+                    cell.Value = Convert.ToDouble(value, CultureInfo.CurrentCulture)
+                ElseIf Double.TryParse(CStr(value), NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, number) AndAlso Not Double.IsNaN(number) AndAlso Not Double.IsInfinity(number) Then
+                    cell.Value = number
                 Else
-                    cells.FirstCell().Value = Convert.ToDouble(value, CultureInfo.CurrentCulture)
+                    cell.Value = CStr(value)
                 End If
             End Set
         End Property

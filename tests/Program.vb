@@ -53,6 +53,11 @@ Friend Module User
         Find(button).PerformClick()
     End Sub
 
+    Public Sub Press(ByVal button As ToolStripItem)
+        Find(button.Owner)
+        button.PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Does what a user does, answering the boxes and file dialogs it opens as Dialogs does, and
     ''' gives what they showed.
@@ -76,11 +81,6 @@ Friend Module User
         Next
         Return box.Text
     End Function
-
-    Public Sub Press(ByVal button As ToolStripItem)
-        Find(button.Owner)
-        button.PerformClick()
-    End Sub
 
     ''' <summary>
     ''' Writes an .xlsx in a folder of the tests, one array a row, and gives its path.
@@ -117,8 +117,8 @@ Friend Module User
     ''' A path in a folder of the tests, with no file there yet.
     ''' </summary>
     Public Function Folder(ByVal name As String) As String
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "caltevo-tests", name)
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        Dim file As String = Path.Combine(Path.GetTempPath(), "caltevo-tests", name)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
         IO.File.Delete(file)
         Return file
     End Function
