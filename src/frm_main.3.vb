@@ -30,6 +30,9 @@ Partial Public Class frm_main
         HSB_rain.Value = 6
         lblrain.Text = 6
 
+        ' Mono sizes a ToolStripTextBox to its text, so an empty latitude box would be 0 pixels wide.
+        Lat_txt.TextBox.MinimumSize = New Size(50, 0)
+
 
 
 

@@ -38,6 +38,14 @@ Public Class ClimateTests
     End Sub
 
     <Fact>
+    Public Sub LatitudeBoxKeepsItsWidthWhenEmpty()
+        Dim main = OpenMain()
+        main.CB_ETmethod.Text = "Hargreaves-Samani"
+        Find(main.Lat_txt.Owner).PerformLayout()
+        Assert.Equal(50, main.Lat_txt.Width)
+    End Sub
+
+    <Fact>
     Public Sub SavedGridHasItsHeaderAndOpensAgain()
         Dim main = OpenMain()
         Import(main, "Assigned", ClimateFile())
