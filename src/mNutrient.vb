@@ -233,8 +233,8 @@ Public Class mNutrient
             P_solution = P_solution - Tran_mineralP
             MineralP_active = MineralP_active + Tran_mineralP
         Else
-            P_solution = P_solution + Tran_mineralP
-            MineralP_active = MineralP_active - Tran_mineralP
+            P_solution = P_solution - Tran_mineralP
+            MineralP_active = MineralP_active + Tran_mineralP
         End If
 
         '*****************Calculate change in active P vs stable************************'
@@ -250,8 +250,8 @@ Public Class mNutrient
             MineralP_stable = MineralP_stable + Tran_mineralP_stable
             MineralP_active = MineralP_active - Tran_mineralP_stable
         Else
-            MineralP_stable = MineralP_stable - Tran_mineralP_stable
-            MineralP_active = MineralP_active + Tran_mineralP_stable
+            MineralP_stable = MineralP_stable + Tran_mineralP_stable
+            MineralP_active = MineralP_active - Tran_mineralP_stable
         End If
 
     End Sub

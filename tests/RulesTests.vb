@@ -88,6 +88,18 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub MineralPMovesTowardItsEquilibriaFromEitherSide()
+        Dim nutrients As New mNutrient()
+        ' At PAI 0.5 solution P balances active P one to one; no mineralisation at 0 °C.
+        For Each pools In {New With {.Solution = 10.0F, .Active = 30.0F, .Stable = 112.0F, .ActiveAfter = 28.0, .StableAfter = 112.0},
+                           New With {.Solution = 30.0F, .Active = 30.0F, .Stable = 200.0F, .ActiveAfter = 34.0, .StableAfter = 196.0}}
+            Dim active As Single = pools.Active, stable As Single = pools.Stable
+            nutrients.P_balance(0, 300, 150, 1, 1, 0, 0, 0, 0, pools.Solution, 0, 1, 1, 0, active, stable, 0.05, 0.5, 0.5)
+            Assert.Equal({pools.ActiveAfter, pools.StableAfter}, {Math.Round(active, 3), Math.Round(stable, 3)})
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Et0AndDieOffFactorsAtTheirBounds()
         Dim main = Forms.frm_main
         Assert.Equal(0.0F, main.assignET0(-10, -8, 0, 100, 0, 60, 0, 355))
