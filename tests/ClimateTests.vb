@@ -41,7 +41,7 @@ Public Class ClimateTests
     Public Sub LatitudeBoxKeepsItsWidthWhenEmpty()
         Dim main = OpenMain()
         main.CB_ETmethod.Text = "Hargreaves-Samani"
-        Find(main.Lat_txt.Owner).PerformLayout()
+        Find(main.Lat_txt.Owner)
         Assert.Equal(50, main.Lat_txt.Width)
     End Sub
 
