@@ -7,8 +7,8 @@ Public Class FrmAddsoil
     ''' </summary>
     Private Sub Addrecordbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Addrecordbtn.Click
 
+        Dim dbSoil As New OleDb.OleDbConnection
         Try
-            Dim dbSoil As New OleDb.OleDbConnection
             Dim adpsoil As OleDb.OleDbDataAdapter
 
             Dim sql, provider As String
@@ -70,11 +70,11 @@ Public Class FrmAddsoil
                 rowCrop.Item(1) = frm_main.HSBplantdate.Value()
 
 
-                ' Season length in days. When planting comes after harvest it wraps the year:
-                ' plant 300, harvest 60 gives 365 - 300 + 60 = 125. Otherwise the count includes
-                ' both days: plant 100, harvest 200 gives 101.
+                ' Season length in days, counting both the planting and the harvest day. When
+                ' planting comes after harvest it wraps the year: plant 300, harvest 60 gives
+                ' 365 - 300 + 60 + 1 = 126. Otherwise plant 100, harvest 200 gives 101.
                 If frm_main.HSBplantdate.Value > frm_main.HSBharvest.Value Then
-                    rowCrop.Item(2) = 365 - frm_main.HSBplantdate.Value + frm_main.HSBharvest.Value
+                    rowCrop.Item(2) = 365 - frm_main.HSBplantdate.Value + frm_main.HSBharvest.Value + 1
                 Else
                     rowCrop.Item(2) = frm_main.HSBharvest.Value - frm_main.HSBplantdate.Value + 1
                 End If
@@ -223,6 +223,8 @@ Public Class FrmAddsoil
             ' message, and the dialog closes.
             MessageBox.Show("Unexpected error has occured", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
+        Finally
+            dbSoil.Close()
         End Try
     End Sub
 

@@ -211,20 +211,19 @@ Back:       For myindex = 1 To CInt(rown)
                 ' Sheet columns 1 to 9 go into grid columns 1 to 9. Grid column 0, the date, is
                 ' left empty until the date button is pressed.
                 DG_irr.Item(1, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 1).value, 0)
-                ' FormatNumber with 0 decimals stores rounded text, not the raw value. For
-                ' example, 12.6 becomes "13", so fractional amounts are lost on import.
-                DG_irr.Item(2, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 2).value, 0)
-                DG_irr.Item(3, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 3).value, 0)
-                DG_irr.Item(4, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 4).value, 0)
-                DG_irr.Item(5, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 5).value, 0)
-                DG_irr.Item(6, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 6).value, 0)
-                DG_irr.Item(7, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 7).value, 0)
-                DG_irr.Item(8, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 8).value, 0)
-                DG_irr.Item(9, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 9).value, 0)
+                ' Days are whole; amounts keep two decimals, as the automatic schedule writes them.
+                DG_irr.Item(2, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 2).value, 2)
+                DG_irr.Item(3, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 3).value, 2)
+                DG_irr.Item(4, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 4).value, 2)
+                DG_irr.Item(5, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 5).value, 2)
+                DG_irr.Item(6, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 6).value, 2)
+                DG_irr.Item(7, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 7).value, 2)
+                DG_irr.Item(8, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 8).value, 2)
+                DG_irr.Item(9, i - 1).Value = FormatNumber(xlWorkSheet.Cells(i + 1, 9).value, 2)
             Next
-
+            xlApp.Quit()
+            MsgBox("Done")
         End If
-        MsgBox("Done")
 
     End Sub
 
@@ -297,7 +296,7 @@ Back:       For myindex = 1 To CInt(rown)
     End Sub
 
     Private Sub txt_threshold_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_threshold.KeyPress
-        integer_keypress(txt_ECsat.Text, e)
+        integer_keypress(txt_threshold.Text, e)
     End Sub
 
     Private Sub OrgN_txt_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles OrgN_txt.KeyPress

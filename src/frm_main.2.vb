@@ -27,7 +27,7 @@ Partial Public Class frm_main
                 oXL.workbooks(1).worksheets(1).cells(1, 10).value = "ET"
             Else
                 Dim data As Date = New Date
-                data = DGClima.Item(0, i - 1).Value
+                data = Date.ParseExact(DGClima.Item(0, i - 1).Value, "d/M/yyyy", Nothing)
                 oXL.workbooks(1).worksheets(1).cells(i + 1, 1).value = data.Day
                 oXL.workbooks(1).worksheets(1).cells(i + 1, 2).value = data.Month
                 oXL.workbooks(1).worksheets(1).cells(i + 1, 3).value = data.Year
@@ -64,15 +64,16 @@ Partial Public Class frm_main
         If linhas = 0 Then
             dataAnterior = Date.Now
         Else
-            dataAnterior = DGClima.Item(0, linhas - 1).Value
+            ' The grid holds day-first text, so it is read in that form whatever the culture.
+            dataAnterior = Date.ParseExact(DGClima.Item(0, linhas - 1).Value, "d/M/yyyy", Nothing)
         End If
         DGClima.Item(0, linhas).Value = dataAnterior.AddDays(1).ToString("dd/MM/yyyy")
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Dim linhas As Integer = DGClima.Rows.Count
-        ' Removes the last row. The grid must hold at least one row.
-        DGClima.Rows.RemoveAt(linhas - 1)
+        ' Removes the last row; an empty grid has none to remove.
+        If linhas > 0 Then DGClima.Rows.RemoveAt(linhas - 1)
     End Sub
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
@@ -101,13 +102,14 @@ Partial Public Class frm_main
 
         lat = latitude * Math.PI / 180.0 ' R
         dr = 1 + 0.033 * Math.Cos((2 * Math.PI / 365) * doy)
-        ' This has the same Acos range limit as in Radiation, but no guard, so N and Ra become NaN
-        ' when the argument leaves [-1, 1].
-        sunsetAngle = Math.Acos(-Math.Tan(lat) * Math.Tan(0.409 * Math.Sin(((2 * Math.PI / 365) * doy) - 1.39)))
+        ' Acos is only defined on [-1, 1]: beyond it the sun does not set (angle PI) or rise (0).
+        sunsetAngle = Math.Acos(Math.Max(-1, Math.Min(1, -Math.Tan(lat) * Math.Tan(0.409 * Math.Sin(((2 * Math.PI / 365) * doy) - 1.39)))))
         Delta = 0.409 * Math.Sin(((2 * Math.PI / 365) * doy) - 1.39)
         psy = 0.0673645 * ((293.0 - 0.0065 * land) / 293.0) ^ 5.26
         ' For example, sunsetAngle = PI/2 gives N = 12 hours.
         N = (24 / Math.PI) * sunsetAngle
+        ' In polar night there is no radiation, and ET0 is 0 as Radiation gives for it.
+        If N = 0 Then Return 0
         Ra = (24 * 60 / Math.PI) * (0.0820) * dr * _
                             ((sunsetAngle * Math.Sin(lat) * Math.Sin(Delta)) + (Math.Cos(lat) * Math.Cos(Delta) * Math.Sin(sunsetAngle)))
 

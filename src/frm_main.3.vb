@@ -210,10 +210,10 @@ Partial Public Class frm_main
                 ' Columns 2 to 7 hold days after planting, with the planting day counted as day 1.
                 ' For example, planting day 100 and 30 days gives slider day 129. Past day 365 the
                 ' stage wraps into the next year: planting day 300 and 100 days gives day 100 -
-                ' (365 - 300) = 35. update_HSBdate and Edit_btn_Click turn 35 back into 100, so
+                ' (365 - 300) - 1 = 34. update_HSBdate and Edit_btn_Click turn 34 back into 100, so
                 ' all three formulas must be changed together.
                 If dummy > 365 Then
-                    HSBharvest.Value = ds.Tables("Crop table").Rows(index).Item(2) - (365 - HSBplantdate.Value)
+                    HSBharvest.Value = ds.Tables("Crop table").Rows(index).Item(2) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSBharvest.Value = dummy
                 End If
@@ -227,7 +227,7 @@ Partial Public Class frm_main
                 dummy = ds.Tables("Crop table").Rows(index).Item(3) + HSBplantdate.Value - 1
 
                 If dummy > 365 Then
-                    HSBemergencedate.Value = ds.Tables("Crop table").Rows(index).Item(3) - (365 - HSBplantdate.Value)
+                    HSBemergencedate.Value = ds.Tables("Crop table").Rows(index).Item(3) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSBemergencedate.Value = dummy
                 End If
@@ -242,7 +242,7 @@ Partial Public Class frm_main
                 dummy = ds.Tables("Crop table").Rows(index).Item(4) + HSBplantdate.Value - 1
 
                 If dummy > 365 Then
-                    HSB20Cover.Value = ds.Tables("Crop table").Rows(index).Item(4) - (365 - HSBplantdate.Value)
+                    HSB20Cover.Value = ds.Tables("Crop table").Rows(index).Item(4) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSB20Cover.Value = dummy
                 End If
@@ -256,7 +256,7 @@ Partial Public Class frm_main
                 dummy = ds.Tables("Crop table").Rows(index).Item(5) + HSBplantdate.Value - 1
 
                 If dummy > 365 Then
-                    HSBfullcover.Value = ds.Tables("Crop table").Rows(index).Item(5) - (365 - HSBplantdate.Value)
+                    HSBfullcover.Value = ds.Tables("Crop table").Rows(index).Item(5) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSBfullcover.Value = dummy
                 End If
@@ -270,7 +270,7 @@ Partial Public Class frm_main
                 dummy = ds.Tables("Crop table").Rows(index).Item(6) + HSBplantdate.Value - 1
 
                 If dummy > 365 Then
-                    HSBmaturity.Value = ds.Tables("Crop table").Rows(index).Item(6) - (365 - HSBplantdate.Value)
+                    HSBmaturity.Value = ds.Tables("Crop table").Rows(index).Item(6) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSBmaturity.Value = dummy
                 End If
@@ -283,7 +283,7 @@ Partial Public Class frm_main
                 dummy = ds.Tables("Crop table").Rows(index).Item(7) + HSBplantdate.Value - 1
 
                 If dummy > 365 Then
-                    HSBrootdate.Value = ds.Tables("Crop table").Rows(index).Item(7) - (365 - HSBplantdate.Value)
+                    HSBrootdate.Value = ds.Tables("Crop table").Rows(index).Item(7) - (365 - HSBplantdate.Value) - 1
                 Else
                     HSBrootdate.Value = dummy
                 End If
@@ -351,10 +351,10 @@ Partial Public Class frm_main
 
         str(2) = DateDiff(DateInterval.Day, plantingdate, harvestdate)
         ' A negative difference means the stage falls in the following year. For example, day 35
-        ' against planting day 300 gives -265, then 365 - 265 = 100. Otherwise 1 is added so the
-        ' planting day counts as day 1.
+        ' against planting day 300 gives -265, then 365 - 265 + 1 = 101. Either way 1 is added so
+        ' the planting day counts as day 1.
         If (str(2) < 0) Then
-            str(2) = 365 + str(2)
+            str(2) = 365 + str(2) + 1
         Else
             str(2) = str(2) + 1
         End If
@@ -398,8 +398,11 @@ Partial Public Class frm_main
                 ConnCrop.Open()
                 sqlCrop = "select * FROM Crops"
                 adapCrop = New OleDbDataAdapter(sqlCrop, ConnCrop)
-                adapCrop.Fill(dsCrop, "Crop table")
-                ConnCrop.Close()
+                Try
+                    adapCrop.Fill(dsCrop, "Crop table")
+                Finally
+                    ConnCrop.Close()
+                End Try
 
                 i_isRecordexist = dsCrop.Tables("Crop table").Rows.Count
 
@@ -452,8 +455,11 @@ Partial Public Class frm_main
                 ConnCrop.Open()
                 sqlCrop = "select * FROM Crops"
                 adapCrop = New OleDbDataAdapter(sqlCrop, ConnCrop)
-                adapCrop.Fill(dsCrop, "Crop table")
-                ConnCrop.Close()
+                Try
+                    adapCrop.Fill(dsCrop, "Crop table")
+                Finally
+                    ConnCrop.Close()
+                End Try
 
                 ''''''''''''''''''''''''''''''    Save newly changed record 
 
@@ -467,9 +473,9 @@ Partial Public Class frm_main
 
                         dsCrop.Tables("Crop table").Rows(m_indx).Item(1) = HSBplantdate.Value
                         ' Inverse of the wrap used when loading. For example, planting day 300 and
-                        ' harvest day 35 gives 365 - 300 + 35 = 100 days.
+                        ' harvest day 34 gives 365 - 300 + 34 + 1 = 100 days.
                         If HSBplantdate.Value > HSBharvest.Value Then
-                            dsCrop.Tables("Crop table").Rows(m_indx).Item(2) = 365 - HSBplantdate.Value + HSBharvest.Value
+                            dsCrop.Tables("Crop table").Rows(m_indx).Item(2) = 365 - HSBplantdate.Value + HSBharvest.Value + 1
                         Else
                             dsCrop.Tables("Crop table").Rows(m_indx).Item(2) = (HSBharvest.Value - HSBplantdate.Value) + 1
                         End If
@@ -623,8 +629,11 @@ Partial Public Class frm_main
                 ConnSoil.Open()
                 sqlsoil = "select * FROM Soils"
                 adapSoil = New OleDbDataAdapter(sqlsoil, ConnSoil)
-                adapSoil.Fill(dssoil, "Soil table")
-                ConnSoil.Close()
+                Try
+                    adapSoil.Fill(dssoil, "Soil table")
+                Finally
+                    ConnSoil.Close()
+                End Try
 
                 i_isRecordexist = dssoil.Tables("Soil table").Rows.Count
 

@@ -30,8 +30,11 @@ Partial Public Class frm_main
                 cn.Open()
                 Sql = "select * FROM Soils"
                 da = New OleDbDataAdapter(Sql, cn)
-                da.Fill(ds, "Soil table")
-                cn.Close()
+                Try
+                    da.Fill(ds, "Soil table")
+                Finally
+                    cn.Close()
+                End Try
                 Dim Numberofrecords As Integer
                 Numberofrecords = ds.Tables("Soil table").Rows.Count
                 For i As Integer = 0 To ds.Tables("Soil table").Rows.Count - 1

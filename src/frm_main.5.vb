@@ -105,7 +105,7 @@ Partial Public Class frm_main
                 ' The first climate date supplies the year for the planting and harvest dates. An
                 ' early exit here leaves the previous results on screen, because the grids are
                 ' cleared later.
-                Tdate = DGClima(0, 0).Value
+                Tdate = Date.ParseExact(DGClima(0, 0).Value, "d/M/yyyy", Nothing)
             Catch ex As Exception
                 MessageBox.Show("Climate data are missing, check that climate input is correctly uploaded")
                 Exit Sub
@@ -198,6 +198,7 @@ Partial Public Class frm_main
                 sqlstring = "select * FROM Irrigation" 'Select all table
                 data_adapter4 = New OleDbDataAdapter(sqlstring, DBND2)
                 data_adapter4.Fill(ds4, "Irr Prog")
+                DBND2.Close()
                 Scehduleirrigationdam(1) = 0
                 Scehduleirrigationdam(2) = 0
                 Scehduleirrigationdam(3) = 0
@@ -298,7 +299,7 @@ Partial Public Class frm_main
             'Begin the loop
             For N As Integer = 1 To DGClima.Rows.Count
                 ' Rows before the planting date add no grid rows and do not advance Days_counted.
-                Day = Date.Parse(DGClima(0, N - 1).Value)
+                Day = Date.ParseExact(DGClima(0, N - 1).Value, "d/M/yyyy", Nothing)
 
                 'Plant is emerged and the plant uptake of water and nutrients starts
                 If Day >= Planting_dateYTD Then
@@ -673,7 +674,7 @@ Partial Public Class frm_main
                                             Case "Threshold retention capacity"
                                                 aL_Micro(Days_counted) = aroot(Days_counted - 1) - Threshold_ecoli_CFU
                                                 CFUleached = aL_Micro(Days_counted) * In_threshold_balance_CFU / aroot(Days_counted - 1)
-                                                DR_irrigation += CFUleached
+                                                DR_irrigation += CFUleached - Irr_applied
                                                 Irr_applied = CFUleached
                                                 aroot(Days_counted) = Threshold_ecoli_CFU
                                                 'compare the CFU values with holding capacity of the soil
@@ -855,7 +856,7 @@ Partial Public Class frm_main
                         Ntot_txt.Text = FormatNumber(Ntot_uptake, 0)
                         Ptot_txt.Text = FormatNumber(Ptot_uptake, 0)
                         'N and P uptake chart points
-                        Dim Actual_season_temp As Date = Planting_dateYTD.AddDays(Days_counted)
+                        Dim Actual_season_temp As Date = Planting_dateYTD.AddDays(Days_counted - 1)
                         Dim date1 As New ZedGraph.XDate(Actual_season_temp)
                         Dim x8 As Double = date1
                         Dim y8 As Double = Total_nitrogen_mg_kgsoil
@@ -868,11 +869,11 @@ Partial Public Class frm_main
                     '************************************************************************************************
                     'STARTING THE SUMMARY CALCULATION
                     '****************************************************************************************************
-                    If Day >= HarvestdateYTD Or Day = Date.Parse(DGClima(0, DGClima.Rows.Count - 1).Value) Then
+                    If Day >= HarvestdateYTD Or Day = Date.ParseExact(DGClima(0, DGClima.Rows.Count - 1).Value, "d/M/yyyy", Nothing) Then
                         ' The mean seasonal ECe gives the percent yield loss from salinity.
                         ' Example: ECmin 2, ECmax 12 and a mean of 4 give 100 / 10 × 2 = 20.
                         Kstress_YTD = TA_salt_stress / Days_counted
-                        If Kstress_YTD < ECmin Then
+                        If Kstress_YTD <= ECmin Then
                             Kr_YTD = 0
                         Else
                             Kr_YTD = 100 / (ECmax - ECmin) * (Kstress_YTD - ECmin)
@@ -893,8 +894,8 @@ Partial Public Class frm_main
                         DG_summary(7, 0).Value = FormatNumber(TA_salinity_correction, 0)
                         DG_summary(8, 0).Value = FormatNumber(Total_leach, 0)
                         ' Percentage of the applied irrigation that was not counted as CFU
-                        ' leaching water.
-                        DG_summary(9, 0).Value = FormatNumber((TA_irr - Total_leach) * 100 / TA_irr, 2)
+                        ' leaching water; with no irrigation the cell stays empty.
+                        If TA_irr > 0 Then DG_summary(9, 0).Value = FormatNumber((TA_irr - Total_leach) * 100 / TA_irr, 2)
                         Dim dateP As New ZedGraph.XDate(Planting_dateYTD)
                         Dim Xmin As Double = dateP
                         Dim dateH As New ZedGraph.XDate(HarvestdateYTD)
@@ -902,7 +903,7 @@ Partial Public Class frm_main
                         Dim valyy As Single
                         valyy = 0
                         For ib As Integer = 1 To Days_counted
-                            Dim Actual_date As Date = Planting_dateYTD.AddDays(ib)
+                            Dim Actual_date As Date = Planting_dateYTD.AddDays(ib - 1)
                             Dim date10 As New ZedGraph.XDate(Actual_date)
                             Dim x23 As Double = date10
                             ' Deficits are plotted as negative values below the canopy cover line.

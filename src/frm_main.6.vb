@@ -188,7 +188,7 @@ Partial Public Class frm_main
                 Try
                     ' Cells must already hold a date and numbers. Any failed conversion is caught
                     ' below and stops the whole run.
-                    Dim dateTime As Date = DGClima.Item(0, i - 1).Value
+                    Dim dateTime As Date = Date.ParseExact(DGClima.Item(0, i - 1).Value, "d/M/yyyy", Nothing)
                     cell_tmax = DGClima.Item(2, i - 1).Value
                     cell_Tmin = DGClima.Item(1, i - 1).Value
                     ' The day of year (1-366) is what Radiation takes, together with the latitude.

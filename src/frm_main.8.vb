@@ -7,9 +7,11 @@ Partial Public Class frm_main
 
     Private Sub DGClima_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DGClima.EditingControlShowing
         ' Sends keystrokes in the cell editor through TextBox_KeyPress. CType expects the editor
-        ' to be a TextBox.
+        ' to be a TextBox. The grid reuses its editor, so the handler is taken off before it is
+        ' added again.
         If Me.DGClima.CurrentCell.ColumnIndex <= DGClima.Columns.Count And Not e.Control Is Nothing Then
             Dim tb As TextBox = CType(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
@@ -67,6 +69,7 @@ Partial Public Class frm_main
     Private Sub DG_irr_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
         If Me.DG_irr.CurrentCell.ColumnIndex <= DG_irr.Columns.Count And Not e.Control Is Nothing Then
             Dim tb As TextBox = CType(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
@@ -115,8 +118,11 @@ Partial Public Class frm_main
                 myDataadapter = New OleDbDataAdapter(SQLstring, myConnection)
                 ' The whole Irrigation table is loaded so that the matching row can be marked and
                 ' written back.
-                myDataadapter.Fill(myDataset, "scheduling table")
-                myConnection.Close()
+                Try
+                    myDataadapter.Fill(myDataset, "scheduling table")
+                Finally
+                    myConnection.Close()
+                End Try
                 Dim count As Integer
                 count = myDataset.Tables("scheduling table").Rows.Count
                 For i = 0 To myDataset.Tables("scheduling table").Rows.Count - 1
@@ -168,8 +174,11 @@ Partial Public Class frm_main
                 SQLstring = "select * FROM Irrigation"
                 'Fil dataset with sql and search criterias 
                 myDataadapter = New OleDbDataAdapter(SQLstring, myConnection)
-                myDataadapter.Fill(myDataset, "scheduling table")
-                myConnection.Close()
+                Try
+                    myDataadapter.Fill(myDataset, "scheduling table")
+                Finally
+                    myConnection.Close()
+                End Try
                 Dim count As Integer
                 count = myDataset.Tables("scheduling table").Rows.Count
                 For i = 0 To myDataset.Tables("scheduling table").Rows.Count - 1
@@ -434,6 +443,7 @@ Partial Public Class frm_main
         ' Sends keystrokes in the cell editor through TextBox_KeyPress, as for the climate grid.
         If Me.DGPathogen_BP.CurrentCell.ColumnIndex <= DGPathogen_BP.Columns.Count And Not e.Control Is Nothing Then
             Dim tb As TextBox = CType(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub

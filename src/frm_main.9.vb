@@ -33,7 +33,7 @@ Partial Public Class frm_main
 
             ' Only the year of the first climate cell is used, and it anchors both season dates.
             ' An empty or non-date cell throws and ends in the error message below.
-            d13 = DGClima(0, 0).Value
+            d13 = Date.ParseExact(DGClima(0, 0).Value, "d/M/yyyy", Nothing)
             d23 = lblplantdate.Text
 
             'fix the problem when ZedGraph does not show the x values , do not change this part
@@ -347,6 +347,7 @@ Partial Public Class frm_main
             ' Every editable column of this grid must edit through a TextBox; CType throws for any
             ' other editing control, such as a combo box.
             Dim tb As TextBox = CType(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf mPublics.TextBox_KeyPress
             AddHandler tb.KeyPress, AddressOf mPublics.TextBox_KeyPress
         End If
     End Sub

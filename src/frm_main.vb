@@ -26,6 +26,7 @@ Partial Public Class frm_main
         Dim myDate As Date
         Dim J, Tmin, Tmax, rain As Integer
         Dim TMean, Ra, landarea, lat As Single
+        Dim ET0_missing As Boolean
         ofd.Filter = "Network files (*.xlsx)|*.xlsx"
         rCount = 0
         I = 0
@@ -71,79 +72,89 @@ Partial Public Class frm_main
             TStrip.Minimum = 0
             TStrip.Maximum = 365
 
-            ' Row 1 is treated as a header. The loop bound is the whole sheet, but reading really
-            ' ends at the first empty cell in column 2.
-            For I = 1 To m_xlWorkSheet.Rows.Count
-                rCount = rCount + 1
-                ' Only values below 365 are sent to the bar, which stays within its 0 to 365 range
-                ' however long the file is.
-                If I < 365 Then
-                    TStrip.Value = I
-                End If
-
-                If m_xlWorkSheet.Cells(I + 1, 2).value Is Nothing Then
-                    Exit For
-                Else
-                    DGClima.Rows.Add()
-                    ' The cells are used as year, month and day, in that order.
-                    myDate = New Date(CInt(m_xlWorkSheet.Cells(I + 1, J).value), CInt(m_xlWorkSheet.Cells(I + 1, b).value), CInt(m_xlWorkSheet.Cells(I + 1, a).value))
-                    DGClima.Item(0, I - 1).Value = myDate.ToString("dd/MM/yyyy")
-
-
-                    DGClima.Item(1, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, Tmin).value, 2)
-                    DGClima.Item(2, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, Tmax).value, 2)
-
-                    ' For other methods, grid columns 3 to 5 stay empty.
-                    If CB_ETmethod.Text = "Penman-Monteith" Then
-                        DGClima.Item(3, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, RH).value, 2)
-                        DGClima.Item(4, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, ws).value, 2)
-                        DGClima.Item(5, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, sunhour).value, 2)
+            ' A record that cannot be read (an empty or invalid day, month or year, or a non-numeric
+            ' value) stops the import with the grid emptied; Excel is quit either way.
+            Try
+                ' Row 1 is treated as a header. The loop bound is the whole sheet, but reading really
+                ' ends at the first empty cell in column 2.
+                For I = 1 To m_xlWorkSheet.Rows.Count
+                    rCount = rCount + 1
+                    ' Only values below 365 are sent to the bar, which stays within its 0 to 365 range
+                    ' however long the file is.
+                    If I < 365 Then
+                        TStrip.Value = I
                     End If
-                    DGClima.Item(6, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, rain).value, 2)
 
-                    ' If a row's ET0 cannot be computed, column 7 is left blank and the import
-                    ' goes on with the next row.
-                    Try
+                    If m_xlWorkSheet.Cells(I + 1, 2).value Is Nothing Then
+                        Exit For
+                    Else
+                        DGClima.Rows.Add()
+                        ' The cells are used as year, month and day, in that order.
+                        myDate = New Date(CInt(m_xlWorkSheet.Cells(I + 1, J).value), CInt(m_xlWorkSheet.Cells(I + 1, b).value), CInt(m_xlWorkSheet.Cells(I + 1, a).value))
+                        DGClima.Item(0, I - 1).Value = myDate.ToString("dd/MM/yyyy")
 
-                        Dim tmin1, tmax1, tRH, twind, tsunhour As Single
-                        ' The temperatures are read back from the grid, so ET0 uses the values
-                        ' already rounded to two decimals.
-                        tmin1 = CSng(DGClima.Item(1, I - 1).Value)
-                        tmax1 = CSng(DGClima.Item(2, I - 1).Value)
-                        TMean = (tmin1 + tmax1) / 2
-                        'this is the difinition of tmin,tmax, rh, etc
-                        month = myDate.DayOfYear
-                        Select Case CB_ETmethod.Text
-                            Case "Penman-Monteith"
-                                lat = CSng(Lat_txt.Text)
-                                Ra = Radiation(month, lat)
-                                tRH = CSng(DGClima.Item(3, I - 1).Value)
-                                twind = CSng(DGClima.Item(4, I - 1).Value)
-                                tsunhour = CSng(DGClima.Item(5, I - 1).Value)
-                                landarea = CSng(Land_txt.Text)
-                                DGClima.Item(7, I - 1).Value = FormatNumber(assignET0(tmin1, tmax1, twind, tRH, tsunhour, lat, landarea, month), 2)
-                            Case "Hargreaves-Samani"
-                                lat = CSng(Lat_txt.Text)
-                                Ra = Radiation(month, lat)
-                                ' For example, with Tmin 10, Tmax 26 and Ra 15, the result is
-                                ' 0.0023 × 4 × 35.8 × 15 = 4.94.
-                                DGClima.Item(7, I - 1).Value = FormatNumber(0.0023 * (tmax1 - tmin1) ^ 0.5 * (TMean + 17.8) * Ra, 2)
-                            Case "Assigned"
-                                DGClima.Item(7, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, et0).value, 2)
 
-                        End Select
-                    Catch ex As Exception
+                        DGClima.Item(1, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, Tmin).value, 2)
+                        DGClima.Item(2, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, Tmax).value, 2)
 
-                    End Try
+                        ' For other methods, grid columns 3 to 5 stay empty.
+                        If CB_ETmethod.Text = "Penman-Monteith" Then
+                            DGClima.Item(3, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, RH).value, 2)
+                            DGClima.Item(4, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, ws).value, 2)
+                            DGClima.Item(5, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, sunhour).value, 2)
+                        End If
+                        DGClima.Item(6, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, rain).value, 2)
 
-                End If
-            Next
+                        ' If a row's ET0 cannot be computed, column 7 is left blank, the import
+                        ' goes on with the next row and the user is told at the end.
+                        Try
+
+                            Dim tmin1, tmax1, tRH, twind, tsunhour As Single
+                            ' The temperatures are read back from the grid, so ET0 uses the values
+                            ' already rounded to two decimals.
+                            tmin1 = CSng(DGClima.Item(1, I - 1).Value)
+                            tmax1 = CSng(DGClima.Item(2, I - 1).Value)
+                            TMean = (tmin1 + tmax1) / 2
+                            'this is the difinition of tmin,tmax, rh, etc
+                            month = myDate.DayOfYear
+                            Select Case CB_ETmethod.Text
+                                Case "Penman-Monteith"
+                                    lat = CSng(Lat_txt.Text)
+                                    Ra = Radiation(month, lat)
+                                    tRH = CSng(DGClima.Item(3, I - 1).Value)
+                                    twind = CSng(DGClima.Item(4, I - 1).Value)
+                                    tsunhour = CSng(DGClima.Item(5, I - 1).Value)
+                                    landarea = CSng(Land_txt.Text)
+                                    DGClima.Item(7, I - 1).Value = FormatNumber(assignET0(tmin1, tmax1, twind, tRH, tsunhour, lat, landarea, month), 2)
+                                Case "Hargreaves-Samani"
+                                    lat = CSng(Lat_txt.Text)
+                                    Ra = Radiation(month, lat)
+                                    ' For example, with Tmin 10, Tmax 26 and Ra 15, the result is
+                                    ' 0.0023 × 4 × 35.8 × 15 = 4.94.
+                                    DGClima.Item(7, I - 1).Value = FormatNumber(0.0023 * (tmax1 - tmin1) ^ 0.5 * (TMean + 17.8) * Ra, 2)
+                                Case "Assigned"
+                                    DGClima.Item(7, I - 1).Value = FormatNumber(m_xlWorkSheet.Cells(I + 1, et0).value, 2)
+
+                            End Select
+                        Catch ex As Exception
+                            ET0_missing = True
+                        End Try
+
+                    End If
+                Next
+                If ET0_missing Then MessageBox.Show("ET0 could not be calculated for some records, check the latitude and land elevation", "SIM")
+                MessageBox.Show("Climate file was successfully uploaded", "SIM")
+            Catch ex As Exception
+                DGClima.Rows.Clear()
+                MessageBox.Show("Missing records or error in reading the climate file", "SIM")
+            Finally
+                m_xlApp.Quit()
+            End Try
 
         End If
 
         label.Text = ""
         TStrip.Value = 0
-        MessageBox.Show("Climate file was successfully uploaded", "SIM")
 
     End Sub
 

@@ -89,29 +89,30 @@ Public Class mNutrient
         CNDC = 0.58 * rsd / (OrgN_fresh + NO3)
 
         L = 0.58 * rsd / (orgP_fresh + P_solution)
-        ' The factor equals 1 at CNDC 25 and halves every further 25, giving 0.5 at 50. Lower
-        ' ratios are capped at 1.
-        alpha_res = Math.Min(Math.Exp(-0.693 * ((CNDC - 25) / 25)), Math.Exp(-0.693 * ((CNDC - 25) / 25)))
+        ' The factor equals 1 at CNDC 25 and halves every further 25, giving 0.5 at 50; for the
+        ' C:P ratio L it equals 1 at 200 and halves every further 200. The lower one applies, and
+        ' lower ratios are capped at 1.
+        alpha_res = Math.Min(Math.Exp(-0.693 * ((CNDC - 25) / 25)), Math.Exp(-0.693 * ((L - 200) / 200)))
         If alpha_res > 1 Then
             alpha_res = 1
         End If
 
         Nres = beta_residue * alpha_res * (f1 * f2) ^ 0.5
-        ' 0.8 of the decayed amount is added to NO3, and 0.2 moves from OrgN_fresh to OrgN_active.
+        ' The decayed amount leaves OrgN_fresh: 0.8 of it is added to NO3 and 0.2 to OrgN_active.
         f_fresh = 0.8 * Nres * OrgN_fresh
         NO3 = NO3 + f_fresh
         f_active_tot = 0.2 * Nres * OrgN_fresh
-        OrgN_fresh = OrgN_fresh - f_active_tot
+        OrgN_fresh = OrgN_fresh - f_fresh - f_active_tot
         OrgN_active = OrgN_active + f_active_tot
 
         '*****************nitrification and volitization************************'
-        If Tsoil < 5 Then
+        If Tsoil <= 5 Then
         Else
-            ' This part is reached only at 5 °C and above; below that the three ByRef flux outputs
-            ' keep their passed-in values. alpha_T rises by 0.041 per degree, giving 0.41 at 15
-            ' °C.
+            ' This part is reached only above 5 °C, where alpha_T is above 0; otherwise the three
+            ' ByRef flux outputs keep their passed-in values. alpha_T rises by 0.041 per degree,
+            ' giving 0.41 at 15 °C.
             alpha_T = 0.41 * (Tsoil - 5) / 10
-            If WC < (0.25 * FC - 0.75 * PWP) Then
+            If WC < (0.25 * FC + 0.75 * PWP) Then
                 alpha_theta = (WC - PWP) / (0.25 * (FC - PWP))
             Else
                 alpha_theta = 1
@@ -164,7 +165,7 @@ Public Class mNutrient
 
     Public Sub P_balance(ByVal Tsoil As Single, ByVal FC As Single, ByVal WC As Single, _
                ByRef OrgN_active As Single, ByRef OrgN_stable As Single, ByRef OrgP_active As Single, ByRef OrgP_stable As Single, ByRef Phumic As Single, _
-               ByVal orgP_fresh As Single, ByVal P_solution As Single, ByVal rsd As Single, ByVal orgN_fresh As Single, ByVal NO3 As Single, _
+               ByRef orgP_fresh As Single, ByRef P_solution As Single, ByVal rsd As Single, ByVal orgN_fresh As Single, ByVal NO3 As Single, _
                ByVal Fert_P As Single, ByRef MineralP_active As Single, ByRef MineralP_stable As Single, ByVal beta_residue As Single, ByVal PAI As Single, ByVal beta_equ As Single)
         Dim f1, f2 As Single
         Dim CNDC, DMIN, Margp, Tran_mineralP, Tran_mineralP_stable, CPDC, f3, f4, PMN As Single
@@ -200,7 +201,7 @@ Public Class mNutrient
         '        ******/MineralisationFromResidueCtoNutrient**********
         CNDC = 0.58 * rsd / (orgN_fresh + NO3)
         CPDC = 0.58 * rsd / (orgP_fresh + P_solution)
-        Margp = Math.Min(Math.Exp(-0.693 * ((CNDC - 25) / 25)), Math.Exp(-0.693 * ((CNDC - 25) / 25)))
+        Margp = Math.Min(Math.Exp(-0.693 * ((CNDC - 25) / 25)), Math.Exp(-0.693 * ((CPDC - 200) / 200)))
         If Margp > 1 Then
             Margp = 1
         End If

@@ -247,11 +247,11 @@ Module mWaterbalance
             drainage = WC(1) + WC(2) + WC(3) - (potwc(1) + potwc(2) + potwc(3))
             WC(3) = WC(3) - drainage
         End If
-        'to take care of any negatives.........
+        'to take care of any negatives: a layer cannot hold less than no water.........
         'removed on page 27
-        WC(1) = Math.Abs(WC(1))
-        WC(2) = Math.Abs(WC(2))
-        WC(3) = Math.Abs(WC(3))
+        WC(1) = Math.Max(WC(1), 0)
+        WC(2) = Math.Max(WC(2), 0)
+        WC(3) = Math.Max(WC(3), 0)
         Exit Sub
     End Sub
 

@@ -73,12 +73,22 @@ Public Class ClimateTests
         Dim saved = Folder("climate-cancelled.xlsx")
         Assert.Single(ShownBy(Sub() Press(main.TS_save), "Cancel"))
         Assert.False(IO.File.Exists(saved))
+
+        main.CB_ETmethod.Text = "Hargreaves-Samani"
+        Assert.Single(ShownBy(Sub() Press(main.TS_import), "Cancel"))
+        Dim wrongDay = Workbook("climate-wrong-day.xlsx", {"Day", "Month", "Year", "Tmin", "Tmax", "Rain"}, {30, 6, 2025, 15, 29, 0}, {31, 6, 2025, 15, 29, 0})
+        Assert.Equal("Missing records or error in reading the climate file", ShownBy(Sub() Press(main.TS_import), wrongDay).Last())
+        Assert.Equal(0, main.DGClima.Rows.Count)
+        Assert.Equal({"ET0 could not be calculated for some records, check the latitude and land elevation", "Climate file was successfully uploaded"}, ShownBy(Sub() Press(main.TS_import), ClimateFile()).Skip(1))
+        Assert.Equal(3, main.DGClima.Rows.Count)
     End Sub
 
     <Fact>
     Public Sub AddRecordDatesTheDayAfterTheLastAndRemoveTakesTheLast()
         Dim main = OpenMain()
         main.CB_ETmethod.Text = "Hargreaves-Samani"
+        Press(main.ToolStripButton2)
+        Assert.Equal(0, main.DGClima.Rows.Count)
         Press(main.ToolStripButton1)
         Press(main.ToolStripButton1)
         Press(main.ToolStripButton1)
@@ -86,6 +96,17 @@ Public Class ClimateTests
         Press(main.ToolStripButton2)
         Assert.Equal(Date.Today.AddDays(2).ToString("dd/MM/yyyy"), Cells(main.DGClima).Last()(0))
         Assert.Equal(2, main.DGClima.Rows.Count)
+
+        ' Where the month comes first, the day-first dates are still read as such.
+        Import(main, "Assigned", ClimateFile())
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Press(main.ToolStripButton1)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal("18/06/2025", Cells(main.DGClima).Last()(0))
     End Sub
 
     <Fact>

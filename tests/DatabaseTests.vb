@@ -27,6 +27,26 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub SeasonOverTheNewYearCountsThePlantingAndTheLastDay()
+        Dim main = OpenMain()
+        main.CBCrop.Text = "Winter wheat"
+        Assert.Equal({288, 172, 62}, {main.HSBplantdate.Value, main.HSBharvest.Value, main.HSB20Cover.Value})
+        Assert.Equal({"250", "140"}, {main.LBLharvest_DAP.Text, main.lbl20cover_DAP.Text})
+        Slide(main.HSBharvest, 365)
+        Assert.Equal("78", main.LBLharvest_DAP.Text)
+        Slide(main.HSBharvest, 1)
+        Assert.Equal("79", main.LBLharvest_DAP.Text)
+
+        Press(main.New_btn)
+        Forms.FrmAddsoil.txtsoilname.Text = "Short wheat"
+        ShownBy(Sub() Press(Forms.FrmAddsoil.Addrecordbtn))
+        Assert.Equal(79, CInt(Query("select HarvestDate from Crops where Name = 'Short wheat'")(0)(0)))
+        main.CBCrop.Text = "Maize"
+        main.CBCrop.Text = "Short wheat"
+        Assert.Equal(1, main.HSBharvest.Value)
+    End Sub
+
+    <Fact>
     Public Sub SoilIsChosenAddedEditedAndDeleted()
         Dim main = OpenMain()
         main.CBSoil.Text = "Loam"

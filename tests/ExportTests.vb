@@ -39,7 +39,8 @@ Public Class ExportTests
         main.CBirrigation.Text = "Rainfed"
         Run(main)
         rows = Export(main, "results-nutrients.xlsx")
-        Assert.Equal("NaN", rows(2)(9))
+        Assert.Null(rows(2)(9))
+        Assert.Equal("0.00", main.txt_RY_salinity.Text)
         Assert.Equal({"ETc (mm)", "OrgN_fresh (kg/ha)"}, rows(4).Skip(14).Take(2))
         Assert.Equal(32, rows(4).Length)
         Assert.Equal(AsCell(main.DG_P(7, 9).Value), rows(14)(31))

@@ -57,7 +57,8 @@ Public Class RulesTests
         Dim transpiration, evaporation As Single
         For Each day In {New With {.Water = New Single() {0, 10, 20, 30}, .Rain = 20, .Demand = 4, .Cover = 0.5, .After = {16.0, 30.0, 30.0}, .Transpiration = 2.0, .Evaporation = 2.0, .Drainage = 0.0},
                          New With {.Water = New Single() {0, 2, 20, 30}, .Rain = 0, .Demand = 6, .Cover = 0.5, .After = {0.0, 17.8667, 30.0}, .Transpiration = 2.1333, .Evaporation = 2.0, .Drainage = 0.0},
-                         New With {.Water = New Single() {0, 15, 39, 99}, .Rain = 10, .Demand = 2, .Cover = 1.0, .After = {16.0, 40.0, 100.0}, .Transpiration = 2.0, .Evaporation = 0.0, .Drainage = 5.0}}
+                         New With {.Water = New Single() {0, 15, 39, 99}, .Rain = 10, .Demand = 2, .Cover = 1.0, .After = {16.0, 40.0, 100.0}, .Transpiration = 2.0, .Evaporation = 0.0, .Drainage = 5.0},
+                         New With {.Water = New Single() {0, 2, 1, 0.2}, .Rain = 0, .Demand = 6, .Cover = 0.5, .After = {0.0, 1.0, 0.0}, .Transpiration = 0.0, .Evaporation = 2.0, .Drainage = 0.0}}
             Dim drainage As Single = 0
             mWaterbalance.Water_balance(day.Water, capacity, day.Rain, day.Demand, day.Cover, transpiration, evaporation, drainage, 0)
             Assert.Equal(day.After, day.Water.Skip(1).Select(Function(t) Math.Round(t, 4)))
@@ -91,11 +92,36 @@ Public Class RulesTests
     Public Sub MineralPMovesTowardItsEquilibriaFromEitherSide()
         Dim nutrients As New mNutrient()
         ' At PAI 0.5 solution P balances active P one to one; no mineralisation at 0 °C.
-        For Each pools In {New With {.Solution = 10.0F, .Active = 30.0F, .Stable = 112.0F, .ActiveAfter = 28.0, .StableAfter = 112.0},
-                           New With {.Solution = 30.0F, .Active = 30.0F, .Stable = 200.0F, .ActiveAfter = 34.0, .StableAfter = 196.0}}
-            Dim active As Single = pools.Active, stable As Single = pools.Stable
-            nutrients.P_balance(0, 300, 150, 1, 1, 0, 0, 0, 0, pools.Solution, 0, 1, 1, 0, active, stable, 0.05, 0.5, 0.5)
-            Assert.Equal({pools.ActiveAfter, pools.StableAfter}, {Math.Round(active, 3), Math.Round(stable, 3)})
+        For Each pools In {New With {.Solution = 10.0F, .Active = 30.0F, .Stable = 112.0F, .SolutionAfter = 12.0, .ActiveAfter = 28.0, .StableAfter = 112.0},
+                           New With {.Solution = 30.0F, .Active = 30.0F, .Stable = 200.0F, .SolutionAfter = 30.0, .ActiveAfter = 34.0, .StableAfter = 196.0}}
+            Dim solution As Single = pools.Solution, active As Single = pools.Active, stable As Single = pools.Stable, fresh As Single = 0
+            nutrients.P_balance(0, 300, 150, 1, 1, 0, 0, 0, fresh, solution, 0, 1, 1, 0, active, stable, 0.05, 0.5, 0.5)
+            Assert.Equal({pools.SolutionAfter, pools.ActiveAfter, pools.StableAfter}, {Math.Round(solution, 3), Math.Round(active, 3), Math.Round(stable, 3)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ResidueDecaysAtItsScarcerNutrientAndNitrificationFollowsWaterAndWarmth()
+        Dim nutrients As New mNutrient()
+        ' Residue 1000 at 20 °C and field capacity with 10 + 10 N and 1 + 0.5 P: the C:P ratio 387
+        ' limits the decay more than the C:N ratio 29 does.
+        Dim decayed = 0.05 * Math.Exp(-0.693 * (580 / 1.5 - 200) / 200) * Math.Sqrt(0.9 * 20 / (20 + Math.Exp(9.93 - 0.312 * 20)) + 0.1)
+        Dim freshP As Single = 1, solution As Single = 0.5
+        nutrients.P_balance(20, 300, 300, 1, 1, 0, 0, 0, freshP, solution, 1000, 10, 10, 0, 0, 0, 0.05, 0.5, 0.5)
+        Assert.Equal(1 - decayed, freshP, 3)
+
+        Dim no3 As Single = 10, freshN As Single = 10, nh4 As Single = 0, nitrified As Single = 0
+        nutrients.N_balance(2, 20, 300, 150, 0.3, 300, 0, 0, no3, freshN, 1000, 1, 0.5, nh4, nitrified, 0, 0, 0.02, 0.00005, 0, 0, 1.1, 0.15, 0.05)
+        Assert.Equal(10 - 10 * decayed, freshN, 3)
+        Assert.Equal(10 + 8 * decayed, no3, 3)
+
+        ' Below a quarter of the available water nitrification slows: 160 mm between 150 and 300
+        ' gives (160 - 150) / 37.5 of the rate 0.41 at 15 °C; at 5 °C the rate is 0.
+        For Each soil In {New With {.Temperature = 15.0F, .Rate = 0.41 * 10 / 37.5}, New With {.Temperature = 5.0F, .Rate = 0.0}}
+            no3 = 10 : nh4 = 10 : nitrified = 0
+            nutrients.N_balance(2, soil.Temperature, 300, 150, 0.3, 160, 0, 0, no3, 0, 0, 0, 1, nh4, nitrified, 0, 0, 0.02, 0.00005, 0, 0, 1.1, 0.15, 0.05)
+            Assert.Equal(10 * (1 - Math.Exp(-soil.Rate)), nitrified, 3)
+            Assert.Equal(10 + nitrified, no3, 3)
         Next
     End Sub
 
@@ -104,6 +130,9 @@ Public Class RulesTests
         Dim main = Forms.frm_main
         Assert.Equal(0.0F, main.assignET0(-10, -8, 0, 100, 0, 60, 0, 355))
         Assert.Equal(0.0F, main.Radiation(172, 80))
+        ' Beyond the polar circle: polar night gives 0, midnight sun a day of 24 hours.
+        Assert.Equal(0.0F, main.assignET0(-20, -15, 2, 80, 0, 80, 0, 355))
+        Assert.InRange(main.assignET0(5, 15, 2, 70, 20, 80, 0, 172), 1.0F, 10.0F)
         Assert.Equal({-0.1, 1.16, 2.6}, {-2, 22, 35}.Select(Function(t) Math.Round(main.ft_value(t), 4)))
         Assert.Equal(3.0F, main.x_value(75, 150, 0))
         For Each band In {New With {.Temperature = -1.0F, .Slope = 0.0, .Intercept = 0.0}, New With {.Temperature = 12.5F, .Slope = 0.0576, .Intercept = 0.0000023}, New With {.Temperature = 30.0F, .Slope = 0.1289, .Intercept = 0.00001}}

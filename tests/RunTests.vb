@@ -21,6 +21,8 @@ Public Class RunTests
         Assert.Equal(Numbers(main.DG_N, 10).Sum(), CDbl(main.Ntot_txt.Text), 0)
         Assert.Equal({6, 2, 2}, {main.zg1, main.zg2, main.ZG_Nuptake}.Select(Function(chart) chart.GraphPane.CurveList.Count))
         Assert.Equal(10, main.ZG_Nuptake.GraphPane.CurveList(0).Points.Count)
+        Dim planted As Double = New ZedGraph.XDate(New Date(2025, 5, 1))
+        Assert.Equal({planted, planted}, {main.zg1, main.ZG_Nuptake}.Select(Function(chart) chart.GraphPane.CurveList(0).Points(0).X))
     End Sub
 
     Private Shared Function Manual(ByVal main As frm_main, ByVal ParamArray schedule()() As String) As frm_main
@@ -68,15 +70,18 @@ Public Class RunTests
             Assert.Equal(10000 / before * 100, CDbl(main.DG_summary(9, 0).Value), 2)
         Next
 
-        main.CB_leaching.Text = "Proportional to leached water volume"
         main.Txt_C0_10.Text = "5"
-        Assert.Empty(Run(main))
-        Dim previous = Numbers(main.DGquality, 4)(1)
-        Assert.Equal(10000, Numbers(main.DGquality, 4)(2))
-        ' Above the threshold the day before, the flushing depth replaces the 20 mm: the excess share
-        ' of the profile water (capacity 1.2 m x 160 mm/m, and the drainage shown less that change).
-        Dim flushed = Numbers(main.DGwater, 2)(2)
-        Assert.Equal((previous - 10000) / previous * (1.2 * 160 + Numbers(main.DGwater, 3)(2) - flushed + 20), flushed, 0)
+        For Each choice In {New With {.Leaching = "Proportional to leached water volume", .Count = 10000}, New With {.Leaching = "Threshold retention capacity", .Count = 1200}}
+            main.CB_leaching.Text = choice.Leaching
+            Assert.Empty(Run(main))
+            Dim previous = Numbers(main.DGquality, 4)(1)
+            Assert.Equal(choice.Count, Numbers(main.DGquality, 4)(2))
+            ' Above the threshold the day before, the flushing depth replaces the 20 mm: the excess
+            ' share of the profile water (capacity 1.2 m x 160 mm/m, and the drainage shown less that
+            ' change).
+            Dim flushed = Numbers(main.DGwater, 2)(2)
+            Assert.Equal((previous - 10000) / previous * (1.2 * 160 + Numbers(main.DGwater, 3)(2) - flushed + 20), flushed, 0)
+        Next
     End Sub
 
     <Fact>

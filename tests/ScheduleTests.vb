@@ -29,16 +29,18 @@ Public Class ScheduleTests
         Dim file = Workbook("schedule.xlsx", header, {10, 25.4, 1000, 1.2, 5, 10, 2, 3, 1}, {20, 30, 0, 0.8, 0, 0, 0, 0, 0})
         Press(main.ToolStripButton4)
         Assert.Equal("Done", ShownBy(Sub() Press(main.ToolStripButton7), file).Last())
-        Assert.Equal({Nothing, "10", "25", "1,000", "1", "5", "10", "2", "3", "1"}, Cells(main.DG_irr)(0))
+        Assert.Equal({Nothing, "10", "25.40", "1,000.00", "1.20", "5.00", "10.00", "2.00", "3.00", "1.00"}, Cells(main.DG_irr)(0))
         Assert.Equal(2, main.DG_irr.Rows.Count)
 
         Dim saved = Folder("schedule-saved.xlsx")
         ShownBy(Sub() Press(main.ToolStripButton6), saved)
         Dim rows = Sheet(saved)
         Assert.Equal(header, rows(0))
-        Assert.Equal({10.0, 25.0, 1000.0, 1.0, 5.0, 10.0, 2.0, 3.0, 1.0}, rows(1).Cast(Of Double))
+        Assert.Equal({10.0, 25.4, 1000.0, 1.2, 5.0, 10.0, 2.0, 3.0, 1.0}, rows(1).Cast(Of Double))
         Dim before = Cells(main.DG_irr)
         ShownBy(Sub() Press(main.ToolStripButton7), saved)
+        Assert.Equal(before, Cells(main.DG_irr))
+        Assert.Single(ShownBy(Sub() Press(main.ToolStripButton7), "Cancel"))
         Assert.Equal(before, Cells(main.DG_irr))
     End Sub
 End Class
