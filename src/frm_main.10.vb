@@ -361,9 +361,9 @@ Partial Public Class frm_main
 
         Catch ex As Exception
 
-            ' Every exception raised in the Try block ends here with this message, not only a
-            ' locked or open file. SaveAs and quit are skipped on that path.
-            MessageBox.Show("Couldn't save the xlsx file! check that the xlsx file is not open or in use")
+            ' Every exception raised in the Try block ends here, not only a locked or open file, so
+            ' the message carries its cause. SaveAs and quit are skipped on that path.
+            MessageBox.Show("Couldn't save the xlsx file! check that the xlsx file is not open or in use" & vbCrLf & ex.Message)
 
         End Try
 

@@ -18,6 +18,8 @@ Public Class ExportTests
     <Fact>
     Public Sub ExportWritesTheSummaryAndTheDailyColumnsOfTheTickedOptions()
         Dim main = Prepare(OpenMain())
+        Dim early = ShownBy(Sub() Press(main.btn_export), Folder("results-early.xlsx")).Last()
+        Assert.StartsWith("Couldn't save the xlsx file! check that the xlsx file is not open or in use" & vbCrLf & "Index was out of range", early)
         main.CBirrigation.Text = "Weekly 25 mm"
         Run(main)
         Dim rows = Export(main, "results.xlsx")
