@@ -19,12 +19,12 @@ Partial Public Class frm_main
         Dim TA_leaching As Single, TA_runoff As Single, TA_salt_stress As Single, TA_salinity_correction As Single
         Dim Plant_CI As Single, Total_leach As Single
         Dim SWCcurrent As Single, last_theta1m As Single, SIMULATED_THETA As Single, DELTAL_RAW_THETA As Single
-        Dim plantyear As Integer, Eocoli_CFUcon As Single
+        Dim Season_days As Integer, Ecoli_CFUcon As Single
         Dim Tdate As Date, Day As Date
         'declare spatial variables and temporal variables and constant plant
         Dim Canopy_cover As Single, DR_irrigation As Single, Planting_dateYTD As Date, HarvestdateYTD As Date
         Dim FC As Single, PWP As Single, Saturation As Single, Soil_density As Single, Volumetric_saturation As Single
-        Dim saturated_thetaroot As Single, KZmax As Integer, Rootmax As Single, Fraction_Plant As Single, Kc As Single
+        Dim Planting_depth As Single, KZmax As Integer, Rootmax As Single, Fraction_Plant As Single, Kc As Single
         Dim Eemerg As Integer, E20cover As Integer, Efullcover As Integer, Emature As Integer, EHarvest As Integer, MaxCover As Integer
         Dim Root_Depth As Single, Ksalinity As Single, deltathetaroot As Single
         Dim Days_counted As Integer, Day_diff_append As Integer, Irr_timing As Integer, fas As Integer
@@ -35,8 +35,8 @@ Partial Public Class frm_main
         Dim SMD() As Single, RAW_THETA_subsurface() As Single, RAW_thetaroot() As Single, TAW_total() As Single
         Dim Canopy_cover_daily() As Single, irrigation_needed() As Single, AvailableTDS() As Single
         Dim salinity_micro_correction() As Single, aroot() As Single, aL_Micro() As Single, ECe_daily() As Single
-        Dim simulatedevapotranspiration() As Single, simulatedrainfall() As Single, rainfall() As Single, TDS_rainfall() As Single, soil_temperature() As Single
-        Dim Scehduleirrigationdam() As String
+        Dim Tmin_daily() As Single, Tmax_daily() As Single, rainfall() As Single, ET0_daily() As Single, soil_temperature() As Single
+        Dim Irrigation_code() As String
         Dim Salinity_micro As Boolean, Ecoli_balance As Boolean, Nutrient_balance As Boolean
         'Declare variables for the salinity balance
         Dim ECsat As Single, ECW As Single, ECmin As Single, ECmax As Single, Slope_salinity As Single
@@ -127,8 +127,8 @@ Partial Public Class frm_main
                 End If
                 ' Inclusive count of season days: 1 Jan to 10 Jan gives 10. The daily climate
                 ' arrays below are sized from it.
-                plantyear = (DateDiff(DateInterval.Day, Planting_dateYTD, HarvestdateYTD)) + 1
-                saturated_thetaroot = lblplantdepth.Text
+                Season_days = (DateDiff(DateInterval.Day, Planting_dateYTD, HarvestdateYTD)) + 1
+                Planting_depth = lblplantdepth.Text
                 KZmax = LBLrootdate_DAP.Text
                 Rootmax = lblmaxroot.Text
                 Eemerg = lblemergencedate_DAP.Text
@@ -169,16 +169,16 @@ Partial Public Class frm_main
             'END-----------------------------------------------------------------------
 
             'DECLARE VARIABLES FOR DAILY WATER BALANCE------------------------
-            ReDim simulatedevapotranspiration(plantyear)
-            ReDim simulatedrainfall(plantyear)
-            ReDim TDS_rainfall(plantyear)
-            ReDim rainfall(plantyear)
-            ReDim soil_temperature(plantyear)
+            ReDim Tmin_daily(Season_days)
+            ReDim Tmax_daily(Season_days)
+            ReDim ET0_daily(Season_days)
+            ReDim rainfall(Season_days)
+            ReDim soil_temperature(Season_days)
             Days_counted = 0
             Day_diff_append = 0
 
             ' Indexes 1 to 4 match growth stage fas; index 0 is not used.
-            ReDim Scehduleirrigationdam(4)
+            ReDim Irrigation_code(4)
             'define irrigation thresholds given from the schedule database if irrigation is automated
             If Scheduletype = 1 Then
                 Dim DBND2 As OleDbConnection
@@ -199,19 +199,19 @@ Partial Public Class frm_main
                 data_adapter4 = New OleDbDataAdapter(sqlstring, DBND2)
                 data_adapter4.Fill(ds4, "Irr Prog")
                 DBND2.Close()
-                Scehduleirrigationdam(1) = 0
-                Scehduleirrigationdam(2) = 0
-                Scehduleirrigationdam(3) = 0
-                Scehduleirrigationdam(4) = 0
+                Irrigation_code(1) = 0
+                Irrigation_code(2) = 0
+                Irrigation_code(3) = 0
+                Irrigation_code(4) = 0
                 'Assign irrigation threshold based on the irrigation type selected
                 For iri As Integer = 1 To ds4.Tables("Irr Prog").Rows.Count
                     ' Column 1 is the irrigation type name, and columns 2 to 5 are the thresholds
                     ' for growth stages 1 to 4. Without a matching row, all thresholds stay 0.
                     If ds4.Tables("Irr Prog").Rows(iri - 1)(1) = CBirrigation.Text Then
-                        Scehduleirrigationdam(1) = ds4.Tables("Irr Prog").Rows(iri - 1)(2)
-                        Scehduleirrigationdam(2) = ds4.Tables("Irr Prog").Rows(iri - 1)(3)
-                        Scehduleirrigationdam(3) = ds4.Tables("Irr Prog").Rows(iri - 1)(4)
-                        Scehduleirrigationdam(4) = ds4.Tables("Irr Prog").Rows(iri - 1)(5)
+                        Irrigation_code(1) = ds4.Tables("Irr Prog").Rows(iri - 1)(2)
+                        Irrigation_code(2) = ds4.Tables("Irr Prog").Rows(iri - 1)(3)
+                        Irrigation_code(3) = ds4.Tables("Irr Prog").Rows(iri - 1)(4)
+                        Irrigation_code(4) = ds4.Tables("Irr Prog").Rows(iri - 1)(5)
                         Exit For
                     End If
                 Next iri
@@ -314,16 +314,16 @@ Partial Public Class frm_main
 
                     'READ DAILY CLIMATE----------  
                     Try
-                        simulatedevapotranspiration(Days_counted) = DGClima(1, N - 1).Value
-                        simulatedrainfall(Days_counted) = DGClima(2, N - 1).Value
+                        Tmin_daily(Days_counted) = DGClima(1, N - 1).Value
+                        Tmax_daily(Days_counted) = DGClima(2, N - 1).Value
                         rainfall(Days_counted) = DGClima(6, N - 1).Value
-                        TDS_rainfall(Days_counted) = DGClima(7, N - 1).Value
+                        ET0_daily(Days_counted) = DGClima(7, N - 1).Value
                     Catch ex As Exception
                         MessageBox.Show("Error in reading climate data! , check climate data")
                         Exit Sub
                     End Try
 
-                    Root_Depth = find_rdepth(Days_counted, saturated_thetaroot, KZmax, Rootmax)
+                    Root_Depth = find_rdepth(Days_counted, Planting_depth, KZmax, Rootmax)
                     ' ----- PLANT COVER Canopy_cover and water saturated volume calculation
                     Canopy_cover = ccover(Days_counted, Eemerg, E20cover, Efullcover, Emature, EHarvest, MaxCover)
                     assign_thetas(CA, FC, PWP, Saturation, Root_Depth, Rootmax, Fraction_Plant)
@@ -347,7 +347,7 @@ Partial Public Class frm_main
                             ' climate columns 1 and 2.
                             soil_temperature(Days_counted) = Tsoil_txt.Text
                         Catch ex As Exception
-                            soil_temperature(Days_counted) = (simulatedevapotranspiration(Days_counted) + simulatedrainfall(Days_counted)) / 2
+                            soil_temperature(Days_counted) = (Tmin_daily(Days_counted) + Tmax_daily(Days_counted)) / 2
                         End Try
 
                         'ASSIGN INITIAL ECOLI CONTENT--------------------------------------------------
@@ -356,8 +356,8 @@ Partial Public Class frm_main
                                 ' The count is a mantissa times a power of ten: 2.5 and 3 give
                                 ' 2500. Index 0 holds the state before the first day, because each
                                 ' day reads the previous index.
-                                Eocoli_CFUcon = CSng(Txt_C0.Text) * (10 ^ CSng(Txt_C0_10.Text))
-                                aroot(Days_counted - 1) = Eocoli_CFUcon
+                                Ecoli_CFUcon = CSng(Txt_C0.Text) * (10 ^ CSng(Txt_C0_10.Text))
+                                aroot(Days_counted - 1) = Ecoli_CFUcon
                             Catch ex As Exception
                                 MessageBox.Show("Initial soil CFU content is missing! ")
                                 Exit Sub
@@ -383,9 +383,9 @@ Partial Public Class frm_main
                         Ksalinity = 1
                     End If
                     dailyrunoff = runoff(rainfall(Days_counted), soilinitialaverageaccumulated(1), CA(1), CNs, CNchoice)
-                    DC_irreco = TDS_rainfall(Days_counted) * Kc * Canopy_cover
+                    DC_irreco = ET0_daily(Days_counted) * Kc * Canopy_cover
                     eco_irr_check = False
-                    DC_ecco = TDS_rainfall(Days_counted) * Kc * Canopy_cover * Ksalinity
+                    DC_ecco = ET0_daily(Days_counted) * Kc * Canopy_cover * Ksalinity
                     RAINFALL_balanc = rainfall(Days_counted) - dailyrunoff
                     If RAINFALL_balanc < 0 Then RAINFALL_balanc = 0
                     deltathetaroot = water_rootchange(Root_Depth, root_depth_last, FC, PWP)
@@ -399,11 +399,11 @@ Partial Public Class frm_main
                     Else
                         'count only evaporation since no plant uptake occured
                         Topsoil_water = soilinitialaverageaccumulated(1)
-                        If Topsoil_water > TDS_rainfall(Days_counted) Then
-                            evaporation = TDS_rainfall(Days_counted)
+                        If Topsoil_water > ET0_daily(Days_counted) Then
+                            evaporation = ET0_daily(Days_counted)
                             soilinitialaverageaccumulated(1) = soilinitialaverageaccumulated(1) - evaporation
                         Else
-                            If Topsoil_water < TDS_rainfall(Days_counted) Then
+                            If Topsoil_water < ET0_daily(Days_counted) Then
                                 evaporation = soilinitialaverageaccumulated(1)
                                 soilinitialaverageaccumulated(1) = 0
                             End If
@@ -435,7 +435,7 @@ Partial Public Class frm_main
                     DGplant(4, Days_counted - 1).Value = FormatNumber(Root_Depth, 2)
                     DGplant(5, Days_counted - 1).Value = FormatNumber(Kc_stress, 2)
                     DGplant(6, Days_counted - 1).Value = FormatNumber(evaporation, 2)
-                    DGplant(8, Days_counted - 1).Value = FormatNumber((simulatedrainfall(Days_counted) + simulatedevapotranspiration(Days_counted)) / 2, 2)
+                    DGplant(8, Days_counted - 1).Value = FormatNumber((Tmax_daily(Days_counted) + Tmin_daily(Days_counted)) / 2, 2)
                     DGplant(9, Days_counted - 1).Value = FormatNumber(rainfall(Days_counted), 1)
                     ' SWCcurrent is the capacity of layers 1 and 2, not their current water. It is
                     ' the divisor for the salt and nitrate leaching fractions.
@@ -449,7 +449,7 @@ Partial Public Class frm_main
                     'Define the irrigation application as function automated interface scheduling or from the database
                     If Scheduletype = 1 Then
                         'automated irrigation
-                        DR_irrigation_eco = auto_irr_volume(Scehduleirrigationdam(fas), SMD(Days_counted - 1), Day_diff_append, SWCcurrent)
+                        DR_irrigation_eco = auto_irr_volume(Irrigation_code(fas), SMD(Days_counted - 1), Day_diff_append, SWCcurrent)
 
                         If Nutrient_balance = True Then
                             ' A concentration times the depth times 10/1000 gives the added
@@ -580,9 +580,8 @@ Partial Public Class frm_main
                     soil_temp = New mNutrient()
                     ' Day 1 keeps the initial temperature; later days are stepped from the
                     ' previous day's value.
-                    If Days_counted <> 1 Then soil_temperature(Days_counted) = soil_temp.soil_temp(Root_Depth / 2, (simulatedevapotranspiration(Days_counted) + simulatedrainfall(Days_counted)) / 2, soil_temperature(Days_counted - 1), Math.Abs(DELTAL_RAW_THETA), Soil_density)
+                    If Days_counted <> 1 Then soil_temperature(Days_counted) = soil_temp.soil_temp(Root_Depth / 2, (Tmin_daily(Days_counted) + Tmax_daily(Days_counted)) / 2, soil_temperature(Days_counted - 1), Math.Abs(DELTAL_RAW_THETA), Soil_density)
                     DGplant(7, Days_counted - 1).Value = FormatNumber(soil_temperature(Days_counted), 2)
-2:
                     'SALT LEACHING
                     If Salinity_micro = True Then
                         ' Salt leaves with the drainage in proportion to the drained depth over
