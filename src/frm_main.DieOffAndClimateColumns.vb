@@ -182,7 +182,7 @@ Partial Public Class frm_main
             ' i is 1-based so the error message shows a user-facing row number, and the grid is
             ' indexed with i - 1.
             For i = 1 To DGClima.Rows.Count
-                Dim cell_date As Integer
+                Dim doy As Integer
                 Dim cell_tmax, cell_Tmin As Single
                 Dim ET0, Tavg As Single
                 Try
@@ -192,18 +192,18 @@ Partial Public Class frm_main
                     cell_tmax = DGClima.Item(2, i - 1).Value
                     cell_Tmin = DGClima.Item(1, i - 1).Value
                     ' The day of year (1-366) is what Radiation takes, together with the latitude.
-                    cell_date = dateTime.DayOfYear
+                    doy = dateTime.DayOfYear
                     Tavg = (cell_Tmin + cell_tmax) / 2
-                    Dim Ra As Single = Radiation(cell_date, latt)
+                    Dim Ra As Single = Radiation(doy, latt)
                     If CB_ETmethod.Text = "Penman-Monteith" Then
                         Dim Rhumid, Wind, Sun_hours As Single
                         Rhumid = DGClima.Item(3, i - 1).Value
-                        Sun_hours = DGClima.Item(4, i - 1).Value
-                        Wind = DGClima.Item(5, i - 1).Value
-                        ' Read again for every row, so bad land-cover text is reported as an error
+                        Wind = DGClima.Item(4, i - 1).Value
+                        Sun_hours = DGClima.Item(5, i - 1).Value
+                        ' Read again for every row, so bad elevation text is reported as an error
                         ' at row 1.
-                        Dim landcover As Single = Land_txt.Text
-                        ET0 = assignET0(cell_tmax, cell_Tmin, Sun_hours, Rhumid, Wind, latt, landcover, cell_date)
+                        Dim elevation As Single = Land_txt.Text
+                        ET0 = assignET0(cell_Tmin, cell_tmax, Wind, Rhumid, Sun_hours, latt, elevation, doy)
                     Else
                         ' Hargreaves-Samani. Example: Tmax 30, Tmin 14 gives 0.0023 * 4 * 39.8 *
                         ' Ra, about 0.366 * Ra. With Ra = 15 that is about 5.49.

@@ -16,25 +16,25 @@ Partial Public Class frm_main
         Dim m_xlWorkBook As Excel.Workbook
         Dim m_xlWorkSheet As Excel.Worksheet
 
-        Dim month, RH, sunhour As Integer
+        Dim doy, RH, sunhour As Integer
         Dim et0 As Integer
         Dim ws As Integer
 
         Dim ofd As New OpenFileDialog
-        Dim I, rCount, row, a, b As Integer
+        Dim I, rCount, row, day, month As Integer
         Dim selectedfile As String
         Dim myDate As Date
-        Dim J, Tmin, Tmax, rain As Integer
-        Dim TMean, Ra, landarea, lat As Single
+        Dim year, Tmin, Tmax, rain As Integer
+        Dim TMean, Ra, elevation, lat As Single
         Dim ET0_missing As Boolean
         ofd.Filter = "Network files (*.xlsx)|*.xlsx"
         rCount = 0
         I = 0
         ' The day, month, year, Tmin, Tmax and rain labels each hold a worksheet column number, so
         ' their text must parse as an integer before any file is opened.
-        a = CInt(lblday.Text)
-        b = CInt(lblmonth.Text)
-        J = CInt(lblyear.Text)
+        day = CInt(lblday.Text)
+        month = CInt(lblmonth.Text)
+        year = CInt(lblyear.Text)
         Tmin = CInt(lbltmin.Text)
         Tmax = CInt(lbltmax.Text)
         rain = CInt(lblrain.Text)
@@ -90,7 +90,7 @@ Partial Public Class frm_main
                     Else
                         DGClima.Rows.Add()
                         ' The cells are used as year, month and day, in that order.
-                        myDate = New Date(CInt(m_xlWorkSheet.Cells(I + 1, J).value), CInt(m_xlWorkSheet.Cells(I + 1, b).value), CInt(m_xlWorkSheet.Cells(I + 1, a).value))
+                        myDate = New Date(CInt(m_xlWorkSheet.Cells(I + 1, year).value), CInt(m_xlWorkSheet.Cells(I + 1, month).value), CInt(m_xlWorkSheet.Cells(I + 1, day).value))
                         DGClima.Item(0, I - 1).Value = myDate.ToString("dd/MM/yyyy")
 
 
@@ -116,19 +116,19 @@ Partial Public Class frm_main
                             tmax1 = CSng(DGClima.Item(2, I - 1).Value)
                             TMean = (tmin1 + tmax1) / 2
                             'this is the difinition of tmin,tmax, rh, etc
-                            month = myDate.DayOfYear
+                            doy = myDate.DayOfYear
                             Select Case CB_ETmethod.Text
                                 Case "Penman-Monteith"
                                     lat = CSng(Lat_txt.Text)
-                                    Ra = Radiation(month, lat)
+                                    Ra = Radiation(doy, lat)
                                     tRH = CSng(DGClima.Item(3, I - 1).Value)
                                     twind = CSng(DGClima.Item(4, I - 1).Value)
                                     tsunhour = CSng(DGClima.Item(5, I - 1).Value)
-                                    landarea = CSng(Land_txt.Text)
-                                    DGClima.Item(7, I - 1).Value = FormatNumber(assignET0(tmin1, tmax1, twind, tRH, tsunhour, lat, landarea, month), 2)
+                                    elevation = CSng(Land_txt.Text)
+                                    DGClima.Item(7, I - 1).Value = FormatNumber(assignET0(tmin1, tmax1, twind, tRH, tsunhour, lat, elevation, doy), 2)
                                 Case "Hargreaves-Samani"
                                     lat = CSng(Lat_txt.Text)
-                                    Ra = Radiation(month, lat)
+                                    Ra = Radiation(doy, lat)
                                     ' For example, with Tmin 10, Tmax 26 and Ra 15, the result is
                                     ' 0.0023 × 4 × 35.8 × 15 = 4.94.
                                     DGClima.Item(7, I - 1).Value = FormatNumber(0.0023 * (tmax1 - tmin1) ^ 0.5 * (TMean + 17.8) * Ra, 2)
