@@ -17,10 +17,8 @@ Partial Public Class frm_main
         Dim ExcelApp As Object
         Dim ExcelBook As Object
         Dim row As Integer
-        ' Despite its name, this holds the header column index in row 5, not a row number.
-        Dim tlStartRow As Integer
-        ' Despite its name, this holds the column index for the data rows, not a row number.
-        Dim ntlStartRow As Integer
+        Dim headerColumn As Integer
+        Dim dataColumn As Integer
 
         Try
 
@@ -106,108 +104,108 @@ Partial Public Class frm_main
 
 
                     'save soil nutrents and quality information
-                    tlStartRow = 15
+                    headerColumn = 15
                     ' Optional columns start after the 15 fixed ones. With all three boxes
                     ' checked: salinity takes 16-17, E. coli 18-20 and nutrients 21-37 (9 N, 6 P,
                     ' then N and P uptake). With only nutrients checked they take 16-32.
                     If Chk_salinity.Checked = True Then
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'salinity
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "ECe (dS/m)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "ECe (dS/m)"
 
-                        tlStartRow = tlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Leaching volume (mm)"
+                        headerColumn = headerColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Leaching volume (mm)"
 
 
                     End If
 
                     If Chk_Ecoli.Checked = True Then
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'Ecoli
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "CFU/Rootzone"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "CFU/Rootzone"
 
-                        tlStartRow = tlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "CFU leached"
+                        headerColumn = headerColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "CFU leached"
 
-                        tlStartRow = tlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "CFU/ g soil"
+                        headerColumn = headerColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "CFU/ g soil"
 
                     End If
 
 
                     If Chk_nutrients.Checked = True Then
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgN_fresh (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgN_fresh (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgN_stable (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgN_stable (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgN_active (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgN_active (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "NO3 (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "NO3 (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "NH4 (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "NH4 (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Nitrification (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Nitrification (kg/ha)"
 
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Denitrification (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Denitrification (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Volatilization (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Volatilization (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "NO3 leached (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "NO3 leached (kg/ha)"
 
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgP_fresh (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgP_fresh (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgP_stable (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgP_stable (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "OrgP_active (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "OrgP_active (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "P_solution (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "P_solution (kg/ha)"
 
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Mineral P_stable (kg/ha)"
-                        tlStartRow = tlStartRow + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Mineral P_stable (kg/ha)"
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "Mineral P_active (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "Mineral P_active (kg/ha)"
 
                         ' The two uptake headers close the nutrient block. Moving them means
                         ' moving the matching data writes too.
-                        tlStartRow = tlStartRow + 1
+                        headerColumn = headerColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "N_uptake (kg/ha)"
-                        tlStartRow = tlStartRow + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "N_uptake (kg/ha)"
+                        headerColumn = headerColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5, tlStartRow).value = "P_uptake (kg/ha)"
+                        ExcelApp.workbooks(1).worksheets(1).cells(5, headerColumn).value = "P_uptake (kg/ha)"
 
 
                     End If
@@ -239,31 +237,31 @@ Partial Public Class frm_main
                     ExcelApp.workbooks(1).worksheets(1).cells(5 + row, 15).value = DGwater.Item(5, row - 1).Value
 
                     ' This counter must step through the same checkboxes and increments, in the
-                    ' same order, as tlStartRow did for the headers. Otherwise the values shift
+                    ' same order, as headerColumn did for the headers. Otherwise the values shift
                     ' under the wrong titles.
-                    ntlStartRow = 15
+                    dataColumn = 15
 
                     'save soil nutrents and quality information
                     If Chk_salinity.Checked = True Then
                         ' Salinity uses DGquality columns 2 and 3, under the ECe and Leaching
                         ' volume headers.
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'salinity
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DGquality.Item(2, row - 1).Value
-                        ntlStartRow = ntlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DGquality.Item(3, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DGquality.Item(2, row - 1).Value
+                        dataColumn = dataColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DGquality.Item(3, row - 1).Value
 
 
                     End If
                     If Chk_Ecoli.Checked = True Then
                         ' E. coli uses DGquality columns 4-6, under the three CFU headers.
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'Ecoli
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DGquality.Item(4, row - 1).Value
-                        ntlStartRow = ntlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DGquality.Item(5, row - 1).Value
-                        ntlStartRow = ntlStartRow + 1
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DGquality.Item(6, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DGquality.Item(4, row - 1).Value
+                        dataColumn = dataColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DGquality.Item(5, row - 1).Value
+                        dataColumn = dataColumn + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DGquality.Item(6, row - 1).Value
 
                     End If
 
@@ -272,75 +270,75 @@ Partial Public Class frm_main
                         ' DG_N columns 1-9 follow the nitrogen headers in order. DG_N column 10 is
                         ' written later, after the phosphorus pools, to match the N_uptake header
                         ' position.
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(1, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(1, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(2, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(2, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(3, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(3, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(4, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(4, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(5, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(5, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(6, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(6, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(7, row - 1).Value
-                        ntlStartRow = ntlStartRow + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(7, row - 1).Value
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(8, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(8, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(9, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(9, row - 1).Value
 
                         ' DG_P columns 1-6 follow the phosphorus pool headers. DG_P column 7 is
                         ' written last, under P_uptake.
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(1, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(1, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(2, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(2, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(3, row - 1).Value
-                        ntlStartRow = ntlStartRow + 1
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(3, row - 1).Value
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(4, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(4, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(5, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(5, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(6, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(6, row - 1).Value
 
                         ' N uptake comes from DG_N column 10 but sits after the phosphorus pools,
                         ' mirroring the header order.
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'nitrogen
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_N.Item(10, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_N.Item(10, row - 1).Value
 
-                        ntlStartRow = ntlStartRow + 1
+                        dataColumn = dataColumn + 1
                         'phosphorus
-                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, ntlStartRow).value = DG_P.Item(7, row - 1).Value
+                        ExcelApp.workbooks(1).worksheets(1).cells(5 + row, dataColumn).value = DG_P.Item(7, row - 1).Value
 
 
                     End If
