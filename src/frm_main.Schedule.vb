@@ -113,7 +113,7 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub ToolStripButton8_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton8.Click
-        Dim myind, mytmp As Integer
+        Dim myind, offset As Integer
         Dim mydate As Date
 
         ' Commit any cell still being edited so a just-typed offset is read, not the old value.
@@ -123,14 +123,13 @@ Partial Public Class frm_main
         ' Fills column 0 with a calendar date for each row: the plant date plus the day offset in
         ' column 1. Example: plant date 1 March and offset 10 give "11/Mar".
         For myind = 0 To DG_irr.Rows.Count - 1
-            mytmp = CInt(DG_irr.Item(1, myind).Value)
-            mydate = Nothing
+            offset = CInt(DG_irr.Item(1, myind).Value)
             ' The plant date is parsed from the label text with the current culture's date rules,
             ' so the label must hold a date CDate accepts.
             mydate = CDate(lblplantdate.Text)
             ' Only day and short month are kept. Offsets that cross a year end give no visible
             ' year.
-            DG_irr.Item(0, myind).Value = mydate.AddDays(mytmp).ToString("dd/MMM")
+            DG_irr.Item(0, myind).Value = mydate.AddDays(offset).ToString("dd/MMM")
         Next
 
     End Sub
@@ -144,7 +143,7 @@ Partial Public Class frm_main
 ' Scan from the first row for a selected row and remove it. Removing shifts every later row up by
 ' one, so the scan restarts from the top after each removal rather than going on with stale
 ' indexes.
-Back:       For myindex = 1 To CInt(rown)
+Back:       For myindex = 1 To rown
                 If selected.Contains(DG_irr.Rows(myindex - 1)) Then
                     DG_irr.Rows.RemoveAt(myindex - 1)
                     ' rown counts the rows left, so each restarted scan stops at the new last row.

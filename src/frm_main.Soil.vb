@@ -12,9 +12,7 @@ Partial Public Class frm_main
             If answer = DialogResult.No Then
                 Return
             End If
-            ' 6 is the numeric value of DialogResult.Yes, so this branch runs only on a Yes
-            ' answer.
-            If answer = 6 Then
+            If answer = DialogResult.Yes Then
                 Dim cn As New System.Data.OleDb.OleDbConnection
                 Dim oBuilder As OleDbCommandBuilder
                 Dim ds As New DataSet()

@@ -48,7 +48,7 @@ Module mInterface
     Public Function Irr_code(ByRef hsbtiming As HScrollBar, ByRef HSbamount As HScrollBar,
                           ByRef cbtiming As ComboBox, ByRef cbamount As ComboBox) As String
 
-        Dim paras(4) As String, str1 As String
+        Dim paras(4) As String
         Select Case cbtiming.Text
             Case "Fixed interval"
                 paras(1) = 1
@@ -65,9 +65,7 @@ Module mInterface
                 Exit Function
         End Select
 
-        str1 = cbamount.Text
-
-        Select Case str1
+        Select Case cbamount.Text
             Case "Fixed amount (mm)"
                 paras(2) = 1
             Case "Return to fixed deficit (mm)"
@@ -77,22 +75,19 @@ Module mInterface
         End Select
         ' Zero padding keeps each value at three characters, so Irr_decode and auto_irr_volume can
         ' read fixed positions. A bar maximum of 500 never needs a fourth digit.
-        Dim str As Integer
-        str = hsbtiming.Value
-        If str < 10 Then
+        If hsbtiming.Value < 10 Then
             paras(3) = "00" & hsbtiming.Value
         Else
-            If str < 100 Then
+            If hsbtiming.Value < 100 Then
                 paras(3) = "0" & hsbtiming.Value
             Else
                 paras(3) = hsbtiming.Value
             End If
         End If
-        str = HSbamount.Value
-        If str < 10 Then
+        If HSbamount.Value < 10 Then
             paras(4) = "00" & HSbamount.Value
         Else
-            If str < 100 Then
+            If HSbamount.Value < 100 Then
                 paras(4) = "0" & HSbamount.Value
             Else
                 paras(4) = HSbamount.Value
@@ -186,13 +181,12 @@ Module mInterface
     Public Function Multicrop_code(ByRef chbmulticut As CheckBox, ByRef cbmulticrop As ComboBox,
                           ByRef hsbmulticrop As HScrollBar) As String
 
-        Dim paras(2) As String, str1 As String
+        Dim paras(2) As String
         If Not chbmulticut.Checked Then
             Multicrop_code = "0"
             Exit Function
         Else
-            str1 = cbmulticrop.Text
-            If str1 = "Fixed nymber of days" Then
+            If cbmulticrop.Text = "Fixed nymber of days" Then
                 paras(1) = "1"
                 paras(2) = hsbmulticrop.Value
             Else
@@ -210,7 +204,7 @@ Module mInterface
     ''' amount, 2 a refill down to a fixed deficit, 3 a refill down to a percentage of AWCt.
     ''' </summary>
     Public Function auto_irr_volume(ByVal code As String, ByVal SMD As Single, ByVal last_irr As Integer, ByVal AWCt As Single) As Single
-        Dim paras(4) As String, amount, str1, str2 As String
+        Dim paras(4) As String, amount As String
 
         ' A bare "0" code means no schedule and gives zero.
         If code = 0 Then
@@ -246,8 +240,7 @@ Module mInterface
                 End If
             Case 2
                 If SMD > CInt(paras(3)) Then
-                    str1 = paras(2)
-                    Select Case str1
+                    Select Case paras(2)
                         Case 1
                             amount = CInt(paras(4))
                         Case 2
@@ -265,8 +258,7 @@ Module mInterface
                 ' For example, code "33050040" with SMD 60 and AWCt 100 triggers because 60 > 50,
                 ' and applies 60 - 100*40/100 = 20.
                 If SMD > AWCt * CInt(paras(3)) / 100 Then
-                    str2 = paras(2)
-                    Select Case str2
+                    Select Case paras(2)
                         Case 1
                             amount = CInt(paras(4))
                         Case 2
