@@ -6,7 +6,7 @@ Partial Public Class frm_main
     ''' Loads the Irrigation, Soils and Crops tables into the designer-bound data set before any
     ''' slider or grid is set up.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.IrrigationTableAdapter.Fill(Me.WasimDataSet.Irrigation)
         Me.SoilsTableAdapter.Fill(Me.WasimDataSet.Soils)
         Me.CropsTableAdapter.Fill(Me.WasimDataSet.Crops)

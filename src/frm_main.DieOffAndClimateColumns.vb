@@ -70,7 +70,7 @@ Partial Public Class frm_main
         interpolation = y0 + ((y1 - y0) * (x - x0) / (x1 - x0))
     End Function
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_C.TextChanged
+    Private Sub txt_C_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_C.TextChanged
 
     End Sub
     Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click

@@ -1,6 +1,6 @@
 Public NotInheritable Class frm_start
 
-    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_start_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
        
     End Sub
 
